@@ -1,0 +1,49 @@
+Partial Class frmWizard
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Sensor11TempLabel As System.Windows.Forms.Label
+    Friend WithEvents Sensor11TempLimit As System.Windows.Forms.TextBox
+    Friend WithEvents Sensor10TempLabel As System.Windows.Forms.Label
+    Friend WithEvents Sensor10TempLimit As System.Windows.Forms.TextBox
+    Friend WithEvents Sensor9TempLabel As System.Windows.Forms.Label
+    Friend WithEvents Sensor9TempLimit As System.Windows.Forms.TextBox
+    Friend WithEvents Sensor8TempLabel As System.Windows.Forms.Label
+    Friend WithEvents Sensor8TempLimit As System.Windows.Forms.TextBox
+    Friend WithEvents Sensor7TempLabel As System.Windows.Forms.Label
+    Friend WithEvents Sensor7TempLimit As System.Windows.Forms.TextBox
+    Friend WithEvents Sensor6TempLabel As System.Windows.Forms.Label
+    Friend WithEvents Sensor6TempLimit As System.Windows.Forms.TextBox
+    Friend WithEvents Sensor5TempLabel As System.Windows.Forms.Label
+    Friend WithEvents Sensor5TempLimit As System.Windows.Forms.TextBox
+    Friend WithEvents Sensor4TempLabel As System.Windows.Forms.Label
+    Friend WithEvents Sensor4TempLimit As System.Windows.Forms.TextBox
+    Friend WithEvents Sensor3TempLabel As System.Windows.Forms.Label
+    Friend WithEvents Sensor3TempLimit As System.Windows.Forms.TextBox
+    Friend WithEvents FadeTimer As System.Windows.Forms.Timer
+    Friend WithEvents pnlFCSettings As System.Windows.Forms.Panel
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Fan1SigFreq As System.Windows.Forms.ComboBox
+    Friend WithEvents Fan1MinDC As System.Windows.Forms.TextBox
+    Friend WithEvents Fan1MaxDC As System.Windows.Forms.TextBox
+    Friend WithEvents Fan1OnDC As System.Windows.Forms.TextBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents FC1Label3 As System.Windows.Forms.Label
+    Friend WithEvents FC1Label2 As System.Windows.Forms.Label
+    Friend WithEvents FC1Label1 As System.Windows.Forms.Label
+    Friend WithEvents Fan8SigFreq As System.Windows.Forms.ComboBox
+    Friend WithEvents Fan7SigFreq As System.Windows.Forms.ComboBox
+    Friend WithEvents Fan6SigFreq As System.Windows.Forms.ComboBox
+    Friend WithEvents Fan5SigFreq As System.Windows.Forms.ComboBox
+    Friend WithEvents Fan4SigFreq As System.Windows.Forms.ComboBox
+    Friend WithEvents Fan3SigFreq As System.Windows.Forms.ComboBox
+    Friend WithEvents Fan2SigFreq As System.Windows.Forms.ComboBox
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents FC8Label3 As System.Windows.Forms.Label
+    Friend WithEvents FC8Label2 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmWizard
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlTempSettings As System.Windows.Forms.Panel
+    Friend WithEvents lblTitle1 As System.Windows.Forms.Label
+    Friend WithEvents BackButton As System.Windows.Forms.Button
+    Friend WithEvents NextButton As System.Windows.Forms.Button
+    Friend WithEvents Sensor1Use As System.Windows.Forms.ComboBox
+    Friend WithEvents Sensor2Label1 As System.Windows.Forms.Label
+    Friend WithEvents Sensor1Label1 As System.Windows.Forms.Label
+    Friend WithEvents Sensor12Enable As System.Windows.Forms.CheckBox
+    Friend WithEvents Sensor11Enable As System.Windows.Forms.CheckBox
+    Friend WithEvents Sensor10Enable As System.Windows.Forms.CheckBox
+    Friend WithEvents Sensor9Enable As System.Windows.Forms.CheckBox
+    Friend WithEvents Sensor8Enable As System.Windows.Forms.CheckBox
+    Friend WithEvents Sensor7Enable As System.Windows.Forms.CheckBox
+    Friend WithEvents Sensor6Enable As System.Windows.Forms.CheckBox
+    Friend WithEvents Sensor5Enable As System.Windows.Forms.CheckBox
+    Friend WithEvents Sensor4Enable As System.Windows.Forms.CheckBox
+    Friend WithEvents Sensor3Enable As System.Windows.Forms.CheckBox
+    Friend WithEvents Sensor2Enable As System.Windows.Forms.CheckBox
+    Friend WithEvents Sensor1Enable As System.Windows.Forms.CheckBox
+    Friend WithEvents Sensor12Label1 As System.Windows.Forms.Label
+    Friend WithEvents Sensor11Label1 As System.Windows.Forms.Label
+    Friend WithEvents Sensor10Label1 As System.Windows.Forms.Label
+    Friend WithEvents Sensor9Label1 As System.Windows.Forms.Label
+    Friend WithEvents Sensor8Label1 As System.Windows.Forms.Label
+    Friend WithEvents Sensor7Label1 As System.Windows.Forms.Label
+    Friend WithEvents Sensor6Label1 As System.Windows.Forms.Label
+    Friend WithEvents Sensor5Label1 As System.Windows.Forms.Label
+    Friend WithEvents Sensor4Label1 As System.Windows.Forms.Label
+    Friend WithEvents Sensor3Label1 As System.Windows.Forms.Label
+    Friend WithEvents Sensor2Use As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Sensor12Use As System.Windows.Forms.ComboBox
+    Friend WithEvents Sensor11Use As System.Windows.Forms.ComboBox
+    Friend WithEvents Sensor9Use As System.Windows.Forms.ComboBox
+    Friend WithEvents Sensor8Use As System.Windows.Forms.ComboBox
+    Friend WithEvents Sensor10Use As System.Windows.Forms.ComboBox
+    Friend WithEvents Sensor7Use As System.Windows.Forms.ComboBox
+    Friend WithEvents Sensor6Use As System.Windows.Forms.ComboBox
+    Friend WithEvents Sensor5Use As System.Windows.Forms.ComboBox
+    Friend WithEvents Sensor4Use As System.Windows.Forms.ComboBox
+    Friend WithEvents Sensor3Use As System.Windows.Forms.ComboBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Sensor2TempLabel As System.Windows.Forms.Label
+    Friend WithEvents Sensor2TempLimit As System.Windows.Forms.TextBox
+    Friend WithEvents Sensor1TempLabel As System.Windows.Forms.Label
+    Friend WithEvents Sensor1TempLimit As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Sensor12TempLabel As System.Windows.Forms.Label
+    Friend WithEvents Sensor12TempLimit As System.Windows.Forms.TextBox
+End Class
