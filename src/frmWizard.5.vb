@@ -370,7 +370,7 @@ Partial Public Class frmWizard
             .StartPosition = FormStartPosition.Manual
         End With
         AddOwnedForm(tmpform)
-        AnimateWindow(tmpform.Handle.ToInt32, 200, AW_BLEND)
+        AnimateWindow(tmpform.Handle.ToInt32, 200, AnimateStyles.Blend)
 
         pnlIntro.Visible = False
         pnlStartup.Visible = False

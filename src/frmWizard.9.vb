@@ -351,7 +351,7 @@ Partial Public Class frmWizard
         If FCCount >= 8 Then Units44.Enabled = True
     End Sub
 
-    Private Sub Gain_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Gain44.CheckedChanged, Gain43.CheckedChanged, Gain42.CheckedChanged, Gain41.CheckedChanged, Gain33.CheckedChanged, Gain32.CheckedChanged, Gain31.CheckedChanged, Gain24.CheckedChanged, Gain23.CheckedChanged, Gain22.CheckedChanged, Gain21.CheckedChanged, Gain14.CheckedChanged, Gain13.CheckedChanged, Gain12.CheckedChanged, Gain11.CheckedChanged
+    Private Sub Gain_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Gain44.CheckedChanged, Gain43.CheckedChanged, Gain42.CheckedChanged, Gain41.CheckedChanged, Gain34.CheckedChanged, Gain33.CheckedChanged, Gain32.CheckedChanged, Gain31.CheckedChanged, Gain24.CheckedChanged, Gain23.CheckedChanged, Gain22.CheckedChanged, Gain21.CheckedChanged, Gain14.CheckedChanged, Gain13.CheckedChanged, Gain12.CheckedChanged, Gain11.CheckedChanged
         ' Presets form a grid: the first digit fixes P and I, and the second digit picks D.
         If Gain11.Checked Then
             PValue.Text = 2

@@ -225,9 +225,12 @@ Partial Public Class frmWizard
     ''' caller's variable after the call. The same holds for WriteConfig and for LogFile in
     ''' BeginLogging.
     ''' </summary>
-    Private Declare Function ReadConfig Lib "QstTune.dll" (ByRef INIFile As String) As Boolean
-    Private Declare Function WriteConfig Lib "QstTune.dll" (ByRef INIFile As String) As Boolean
+    Private Declare Function ReadConfig Lib "QstTune.dll" (<MarshalAs(UnmanagedType.LPStr)> ByRef INIFile As String) As Boolean
+    Private Declare Function WriteConfig Lib "QstTune.dll" (<MarshalAs(UnmanagedType.LPStr)> ByRef INIFile As String) As Boolean
     Private Declare Function StopMaxPower Lib "QstTune.dll" () As Boolean
+    ''' <summary>
+    ''' LoadpnlTempDefaults treats a return of -1000 as a sensor that gives no reading.
+    ''' </summary>
     Private Declare Function GetTempLimit Lib "QstTune.dll" (ByVal Index As Integer) As Single
     ''' <summary>
     ''' SetPWMAuto and SetPWMDuty are Public, unlike most of the other imports. Other classes can
@@ -237,7 +240,7 @@ Partial Public Class frmWizard
     Public Declare Function SetPWMAuto Lib "QstTune.dll" (ByVal Index As Integer) As Boolean
     Public Declare Function SetPWMDuty Lib "QstTune.dll" (ByVal Index As Integer, ByVal Usage As Single) As Boolean
     Private Declare Function SetPWMWeighting Lib "QstTune.dll" (ByVal Index As Integer, ByVal Temp As Integer, ByVal Weight As Single) As Boolean
-    Private Declare Function BeginLogging Lib "QstTune.dll" (ByRef LogFile As String, ByVal Append As Boolean, ByVal Rate As Integer) As Boolean
+    Private Declare Function BeginLogging Lib "QstTune.dll" (<MarshalAs(UnmanagedType.LPStr)> ByRef LogFile As String, ByVal Append As Boolean, ByVal Rate As Integer) As Boolean
     Private Declare Function EndLogging Lib "QstTune.dll" () As Boolean
 
     Private Declare Function GetTempKp Lib "QstTune.dll" (ByVal Index As Integer) As Single

@@ -3,13 +3,6 @@ Partial Public Class frmWizard
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' LoadpnlTempDefaults treats a return of -1000 as a sensor that gives no reading.
-    ''' </summary>
-    Private Declare Function GetTempLimit Lib "QstTune.dll" (ByVal Index As Integer) As Single
-
-    Private Declare Function GetCPUTcontrol Lib "QstTune.dll" () As Single
-
-    ''' <summary>
     ''' Builds the weighting table indexed (fan, sensor) from 1, with each responding sensor's
     ''' column scaled to a maximum of 1. Index 0 in every array is left unused.
     ''' </summary>
@@ -182,9 +175,9 @@ Partial Public Class frmWizard
     End Function
 
     ''' <summary>
-    ''' Returns 1 when the watched temperatures and every fan's duty cycle are steady in the same
-    ''' sample. Returns 2 when the 720-second deadline has passed. Returns 3 when TempAbort is set
-    ''' and a reading exceeds its sensor's limit. CPUOnly watches just CPUSensor; otherwise every
+    ''' Returns SUCCESS when the watched temperatures and every fan's duty cycle are steady in the
+    ''' same sample. Returns MIN when the 720-second deadline has passed. Returns USER_RETRY when
+    ''' TempAbort is set and a reading exceeds its sensor's limit. CPUOnly watches just CPUSensor; otherwise every
     ''' responding sensor is watched.
     ''' </summary>
     Private Function WaitForSteadyState(ByVal CPUOnly As Boolean, ByVal TempAbort As Boolean) As Integer
@@ -225,7 +218,7 @@ Partial Public Class frmWizard
                 Next Fan
                 If TempAbort Then
                     If TemperatureDB(CPUSensor).TemperatureSamples(I) > TemperatureDB(CPUSensor).TemperatureLimit Then
-                        Return (3)
+                        Return (ReturnCodes.USER_RETRY)
                     End If
                 End If
             Next
@@ -241,11 +234,11 @@ Partial Public Class frmWizard
                 ProcessTemperatureSample(CPUSensor)
                 If TempAbort Then
                     If TemperatureDB(CPUSensor).TemperatureSamples(TemperatureDB(CPUSensor).CurrentSample) > TemperatureDB(CPUSensor).TemperatureLimit Then
-                        Return (3)
+                        Return (ReturnCodes.USER_RETRY)
                     End If
                 End If
                 If Now > TimeOut Then
-                    Return (2)
+                    Return (ReturnCodes.MIN)
                 End If
                 ' Steady means the slope stays within plus or minus 0.01 and the standard
                 ' deviation stays under 0.5. Fans use the same slope band with PWM_STABLE_STDEV
@@ -259,7 +252,7 @@ Partial Public Class frmWizard
                 Next Fan
                 ' Every fan must pass in the same sample as the temperature.
                 If SteadyState And PWMSteadyCount = FCCount Then
-                    Return (1)
+                    Return (ReturnCodes.SUCCESS)
                 End If
             End While
         Else
@@ -282,7 +275,7 @@ Partial Public Class frmWizard
                     ' CurrentSample.
                     If TempAbort And TemperatureDB(Sensor).Response Then
                         If TemperatureDB(Sensor).TemperatureSamples(I) > TemperatureDB(Sensor).TemperatureLimit Then
-                            Return (3)
+                            Return (ReturnCodes.USER_RETRY)
                         End If
                     End If
 
@@ -308,12 +301,12 @@ Partial Public Class frmWizard
 
                     If TempAbort And TemperatureDB(Sensor).Response Then
                         If TemperatureDB(Sensor).TemperatureSamples(TemperatureDB(Sensor).CurrentSample) > TemperatureDB(Sensor).TemperatureLimit Then
-                            Return (3)
+                            Return (ReturnCodes.USER_RETRY)
                         End If
                     End If
                     ' The deadline is tested only on a responding sensor's turn.
                     If (Now > TimeOut) And TemperatureDB(Sensor).Response Then
-                        Return (2)
+                        Return (ReturnCodes.MIN)
                     End If
                     If TemperatureDB(Sensor).Response Then
                         If TemperatureDB(Sensor).TemperatureSlope < 0.01F And TemperatureDB(Sensor).TemperatureSlope > -0.01F And TemperatureDB(Sensor).TemperatureStDev < 0.5F Then
@@ -335,7 +328,7 @@ Partial Public Class frmWizard
                 ' The steady result needs every sensor either steady or non-responding, and every
                 ' fan steady.
                 If (SensorSteadyCount + TimeOutCount) = SensorCount And PWMSteadyCount = FCCount Then
-                    Return (1)
+                    Return (ReturnCodes.SUCCESS)
                 End If
             End While
         End If
