@@ -618,9 +618,9 @@ Partial Public Class frmWizard
                     ' but the text below is still tidied.
                     SetPWMWeighting((CurrentBoxX - 1), CurrentBoxY - 1, CSng(Replace(NewData, "%", String.Empty)))
 				End If
-                ' The sign is removed and then added back, so the box always ends in exactly one
-                ' percent sign: "45" and "45%" both show as "45%".
-                Grid(CurrentBoxX, CurrentBoxY).Text = Replace(NewData, "%", String.Empty) & "%"
+                ' The sign is removed and then added back in the form the calculation writes and
+                ' NextButton_Click compares: "45", "45%" and "45 %" all show as "45 %".
+                Grid(CurrentBoxX, CurrentBoxY).Text = Trim(Replace(NewData, "%", String.Empty)) & " %"
 			Else
 				Fired = True
 				' These are copied before the modal MsgBox. Events raised while it is open, or

@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>
@@ -26,6 +27,7 @@ Module Ui
     ''' makes the main form. A Windows desktop has the screen-saver key the wizard reads.
     ''' </summary>
     Function StartWizard() As frmWizard
+        Board.Prepare()
         Dim desktop = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Control Panel\Desktop")
         If desktop.GetValue("ScreenSaveActive") Is Nothing Then desktop.SetValue("ScreenSaveActive", "1")
         desktop.Close()
@@ -34,6 +36,70 @@ Module Ui
         Pump(300)
         Return wizard
     End Function
+
+    ''' <summary>
+    ''' Walks from the intro page through Tool Options (the screen-saver box ticked, optionally
+    ''' a settings file to load) to the sensor page, as a user does.
+    ''' </summary>
+    Function StartOnSensorPage(Optional ByVal iniFile As String = Nothing) As frmWizard
+        Dim wizard = StartWizard()
+        wizard.NextButton.PerformClick()
+        wizard.ScreenSaver.Checked = True
+        If iniFile IsNot Nothing Then
+            wizard.INIfileYN.Checked = True
+            wizard.INIFile.Text = iniFile
+        End If
+        wizard.NextButton.PerformClick()
+        Return wizard
+    End Function
+
+    ''' <summary>Types text into a box and moves on to another control, as the user does.</summary>
+    Sub Enter(ByVal box As Control, ByVal text As String, ByVal nextControl As Control)
+        box.Focus()
+        Pump(50)
+        box.Text = text
+        nextControl.Focus()
+        Pump(50)
+    End Sub
+
+    ''' <summary>
+    ''' Runs body while answering each message box the program shows with what answer gives for
+    ''' its text; returns the texts in the order shown.
+    ''' </summary>
+    Function Answering(ByVal answer As Func(Of String, DialogResult), ByVal body As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim answered As New HashSet(Of Form)
+        Dim watcher As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler watcher.Tick, Sub()
+                                     For Each shown In Application.OpenForms.Cast(Of Form)().ToList()
+                                         If shown.GetType().Name = "MessageBoxForm" AndAlso answered.Add(shown) Then
+                                             Dim text = CStr(shown.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(shown))
+                                             texts.Add(text)
+                                             shown.DialogResult = answer(text)
+                                         End If
+                                     Next
+                                 End Sub
+        watcher.Start()
+        Try
+            body()
+        Finally
+            watcher.Stop()
+        End Try
+        Return texts
+    End Function
+
+    ''' <summary>
+    ''' Makes the wizard sample Board.SpeedUp times a second instead of once whenever it sets its
+    ''' sampling to a second, so the long runs take a fraction of the time on a board whose clock
+    ''' runs as many times faster.
+    ''' </summary>
+    Sub SampleFaster(ByVal wizard As frmWizard)
+        Dim watcher As New System.Windows.Forms.Timer With {.Interval = 20}
+        AddHandler watcher.Tick, Sub()
+                                     If wizard.PlotSampleTimer.Interval = 1000 Then wizard.PlotSampleTimer.Interval = 1000 \ Board.SpeedUp
+                                 End Sub
+        watcher.Start()
+    End Sub
 
     Sub Pump(ByVal milliseconds As Integer)
         Dim until = Date.Now.AddMilliseconds(milliseconds)

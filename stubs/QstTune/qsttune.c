@@ -9,7 +9,7 @@
  *
  * The board (physics and settings) is read on first use from the INI file that the environment
  * variable QSTTUNE_BOARD names (see board.ini for the keys).  There is no thread: every call first
- * advances the model to the current wall-clock time in 0.1 s steps.
+ * advances the model to the current wall-clock time (times TimeScale) in 0.1 s steps.
  *   - Each temperature follows a first-order lag (TimeConstant) toward
  *       Ambient + (IdleRise + (LoadRise - IdleRise) * load / 100) * (1 - sum_c Cool_c * duty_c / 100)
  *     where load is the MaxPower level (0 when stopped).  A sensor with Reading=0 reads -1000.
@@ -54,7 +54,7 @@ typedef struct {
 } Fan;
 
 static int loaded, ns, nc, nf, need_update, need_write, maxpower_on, logging;
-static double ambient = 25, tau = 6, load, now_t, log_next, log_rate, log_first;
+static double ambient = 25, tau = 6, timescale = 1, load, now_t, log_next, log_rate, log_first;
 static float tcontrol;
 static time_t log_wall;
 static FILE *logfile;
@@ -127,7 +127,7 @@ static int read_settings(const Ini *ini)
 static void read_physics(const Ini *ini)
 {
     char sec[32], key[32]; double v;
-    GETF("Board", "Ambient", ambient); GETF("Board", "TimeConstant", tau);
+    GETF("Board", "Ambient", ambient); GETF("Board", "TimeConstant", tau); GETF("Board", "TimeScale", timescale);
     GETI("Board", "Sensors", ns); GETI("Board", "Controllers", nc); GETI("Board", "Fans", nf);
     if (ns > MAXS) ns = MAXS;
     if (nc > MAXC) nc = MAXC;
@@ -154,7 +154,8 @@ static int write_ini(const char *path, int physics)
                        : "; QstTune settings (written by WriteConfig)\n");
     fprintf(f, "[Board]\n");
     if (physics)
-        fprintf(f, "Ambient=%g\nTimeConstant=%g\nSensors=%d\nControllers=%d\nFans=%d\n", ambient, tau, ns, nc, nf);
+        fprintf(f, "Ambient=%g\nTimeConstant=%g\nTimeScale=%g\nSensors=%d\nControllers=%d\nFans=%d\n", ambient, tau,
+                timescale, ns, nc, nf);
     fprintf(f, "TcontrolOffset=%g\n", tcontrol);
     for (int i = 0; i < ns; i++) {
         fprintf(f, "\n[Sensor%d]\nUsage=%d\nLimit=%g\nEnabled=%d\nKp=%g\nKi=%g\nKd=%g\n", i, S[i].usage,
@@ -191,7 +192,7 @@ static double mono_now(void)
 {
     struct timespec ts;
     clock_gettime(CLOCK_MONOTONIC, &ts);
-    return ts.tv_sec + ts.tv_nsec / 1e9;
+    return (ts.tv_sec + ts.tv_nsec / 1e9) * timescale;
 }
 
 static double steady_temp(int i)
