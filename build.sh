@@ -11,5 +11,5 @@ if [ "$1" = test ]; then
     cp build/lib*.so build/tests/
     export MONO_IOMAP=all
     mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
-        build/tests/Tests.dll -noshadow -parallel none
+        build/tests/Tests.exe -noshadow -parallel none
 fi

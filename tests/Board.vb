@@ -17,29 +17,29 @@ Module Board
     Declare Function GetPWMDutyOn Lib "QstTune.dll" (ByVal Index As Integer) As Single
     Declare Function GetPWMDutyMax Lib "QstTune.dll" (ByVal Index As Integer) As Single
     Declare Function GetFanUsage Lib "QstTune.dll" (ByVal Index As Integer) As Integer
-    Declare Function GetCPUTcontrol Lib "QstTune.dll" () As Single
     Declare Function SetTempLimit Lib "QstTune.dll" (ByVal Index As Integer, ByVal Limit As Single) As Boolean
     Declare Function WriteConfig Lib "QstTune.dll" (<MarshalAs(UnmanagedType.LPStr)> ByRef INIFile As String) As Boolean
 
     Public Const SpeedUp As Integer = 4
-
-    ''' <summary>
-    ''' Makes a copy of the shipped board in a new folder and points QSTTUNE_BOARD at it; the
-    ''' library reads it on its first call in this process.
-    ''' </summary>
     Public BoardFile As String
 
-    Sub Prepare()
-        If BoardFile Is Nothing Then BoardFile = UseOwnBoard()
+    ''' <summary>
+    ''' Points QSTTUNE_BOARD at a board of this process's own (a fresh copy unless one is given);
+    ''' the library reads it on its first call.
+    ''' </summary>
+    Sub Prepare(Optional ByVal file As String = Nothing)
+        If BoardFile IsNot Nothing Then Return
+        BoardFile = If(file, CopyBoard())
+        Environment.SetEnvironmentVariable("QSTTUNE_BOARD", BoardFile)
     End Sub
 
-    Function UseOwnBoard() As String
+    ''' <summary>A copy of the shipped board in a new folder, its clock SpeedUp times faster.</summary>
+    Function CopyBoard() As String
         Dim folder = Path.Combine(Path.GetTempPath(), "galririo-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Dim boardFile = Path.Combine(folder, "board.ini")
         Dim shipped = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "board.ini"))
         File.WriteAllText(boardFile, shipped.Replace("TimeScale=1", "TimeScale=" & SpeedUp))
-        Environment.SetEnvironmentVariable("QSTTUNE_BOARD", boardFile)
         Return boardFile
     End Function
 

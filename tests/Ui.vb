@@ -55,6 +55,7 @@ Module Ui
 
     ''' <summary>Types text into a box and moves on to another control, as the user does.</summary>
     Sub Enter(ByVal box As Control, ByVal text As String, ByVal nextControl As Control)
+        box.FindForm().Activate()
         box.Focus()
         Pump(50)
         box.Text = text

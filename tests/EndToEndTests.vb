@@ -1,0 +1,78 @@
+Imports System.IO
+
+''' <summary>
+''' The long runs and the jobs that end the program with End (Finish, closing the window),
+''' through the wizard in a process of its own (Driver), on a board of its own.
+''' </summary>
+Public Class EndToEndTests
+
+    ''' <summary>Runs the driver and returns the lines it printed.</summary>
+    Private Shared Function RunDriver(ByVal ParamArray args() As String) As List(Of String)
+        Dim arguments = String.Join(" ", From a In {GetType(Driver).Assembly.Location}.Concat(args) Select """" & a & """")
+        Dim start As New ProcessStartInfo("mono", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using child = Process.Start(start)
+            Dim output = child.StandardOutput.ReadToEndAsync()
+            If Not child.WaitForExit(15 * 60 * 1000) Then child.Kill()
+            Return output.Result.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries).ToList()
+        End Using
+    End Function
+
+    Private Shared Function Seen(ByVal lines As List(Of String), ByVal name As String) As String
+        Return lines.First(Function(line) line.StartsWith(name & ": ")).Substring(name.Length + 2)
+    End Function
+
+    Private Shared Function Messages(ByVal lines As List(Of String)) As String()
+        Return (From line In lines Where line.StartsWith("message: ") Select line.Substring(9)).ToArray()
+    End Function
+
+    <Fact>
+    Sub WeightsResultsGainsAndFinishRunTheirCourseAndSaveEverything()
+        Dim boardFile = Board.CopyBoard()
+        Dim folder = Path.GetDirectoryName(boardFile)
+        Dim iniFile = Path.Combine(folder, "settings.ini")
+        File.Copy(boardFile, iniFile)
+        Dim lines = RunDriver("finish", boardFile, iniFile, folder & "\log.txt")
+
+        Assert.Equal({"New weighting value is invalid",
+                      "Each temperature must have at least one fan controller with a weighting of 100%. Please adjust your matrix",
+                      "One or more values have changed.  Ok to update QST?"}, Messages(lines))
+        Assert.Equal("True", Seen(lines, "next after weights"))
+        Dim grid = (From row In "ABCDE" Select Seen(lines, "grid " & row).Split(";"c)).ToArray()
+        For Each row In grid.Take(4)
+            Assert.Contains("100 %", row)
+        Next
+        Assert.Equal({"0 %", "0 %", "0 %"}, grid(4))
+        Assert.True(CInt(Seen(lines, "log lines")) > 100)
+        Assert.Equal(grid(0)(1), Seen(lines, "A2"))
+        Assert.Equal("True", Seen(lines, "results shown"))
+        Assert.Equal("True", Seen(lines, "gains shown"))
+
+        Dim cpu = Seen(lines, "cpu plotted").Split(";"c).Select(Function(value) CSng(value))
+        Dim overshoot = CSng(Seen(lines, "temperature overshoot"))
+        Assert.InRange(overshoot, 0.01F, cpu.Max() - cpu.Min())
+        Assert.InRange(CSng(Seen(lines, "duty overshoot")), 0.0F, 100.0F)
+        Assert.Equal("True", Seen(lines, "board box"))
+        Assert.Equal("True", Seen(lines, "ini box"))
+
+        Dim saved = File.ReadAllText(boardFile)
+        Assert.Equal("92", Board.IniValue(saved, "Sensor2", "Limit"))
+        Assert.Equal("1.5", Board.IniValue(saved, "Sensor0", "Kp"))
+        Assert.Equal("450", Board.IniValue(saved, "Sensor0", "Kd"))
+        Assert.Equal(grid(0)(0).Replace(" %", ""), Board.IniValue(saved, "Controller0", "Weight0"))
+        Assert.Equal(grid(2)(1).Replace(" %", ""), Board.IniValue(saved, "Controller1", "Weight2"))
+        Assert.Equal("100", Board.IniValue(saved, "Controller0", "Weight4"))
+        Dim written = File.ReadAllText(iniFile)
+        Assert.Equal("92", Board.IniValue(written, "Sensor2", "Limit"))
+        Assert.Equal("450", Board.IniValue(written, "Sensor0", "Kd"))
+    End Sub
+
+    <Fact>
+    Sub ClosingWithUnsavedSettingsAsksAndSavesToTheBoard()
+        Dim boardFile = Board.CopyBoard()
+        Dim lines = RunDriver("close", boardFile)
+        Assert.Equal({"Updated settings have not been saved to QST. Do you want to save these settings?",
+                      "Updated settings have not been saved to the .INI file. Do you want to save these settings?"}, Messages(lines))
+        Assert.Equal("88", Board.IniValue(File.ReadAllText(boardFile), "Sensor2", "Limit"))
+    End Sub
+
+End Class
