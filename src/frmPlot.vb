@@ -6,14 +6,18 @@ Public Class frmPlot
 
     Public Sub New()
         InitializeComponent()
-        ' One channel per sensor, fan controller and fan; the wizard sets their titles and
-        ' hides the absent ones.
-        For I As Integer = 1 To 12
-            Temperature.AddChannel()
-        Next
-        For I As Integer = 1 To 8
-            FanPWM.AddChannel()
-            FanRPM.AddChannel()
+        ' One channel per sensor, fan controller and fan, hidden until the wizard shows those
+        ' the board has; the wizard sets their titles.
+        AddHiddenChannels(Temperature, 12)
+        AddHiddenChannels(FanPWM, 8)
+        AddHiddenChannels(FanRPM, 8)
+    End Sub
+
+    Private Sub AddHiddenChannels(ByVal Plot As AxiPlotLibrary.AxiPlot, ByVal Count As Integer)
+        For I As Integer = 0 To Count - 1
+            Plot.AddChannel()
+            Plot.Channel(I).Visible = False
+            Plot.Channel(I).VisibleInLegend = False
         Next
     End Sub
 

@@ -612,11 +612,12 @@ Partial Public Class frmWizard
 			' CHECK FOR SPACES AND RANGE TEMPERATURE BETWEEN ?? AND ?? CHARACTER ONLY
 			If CheckBoxData(NewData, 100) = True Then
 				If OKToWrite = True Then
-                    ' Grid coordinates are one-based, while SetPWMWeighting takes zero-based ones,
-                    ' so box (3, 1) is written as (2, 0). The percent sign is removed before CSng,
-                    ' so "45%" and "45" both send 45. Nothing is written while OKToWrite is False,
-                    ' but the text below is still tidied.
-                    SetPWMWeighting((CurrentBoxX - 1), CurrentBoxY - 1, CSng(Replace(NewData, "%", String.Empty)))
+                    ' Grid coordinates (sensor, controller) are one-based, while SetPWMWeighting
+                    ' takes a zero-based controller and then sensor, so box (3, 1) is written as
+                    ' (0, 2). The percent sign is removed before CSng, so "45%" and "45" both send
+                    ' 45. Nothing is written while OKToWrite is False, but the text below is still
+                    ' tidied.
+                    SetPWMWeighting(CurrentBoxY - 1, CurrentBoxX - 1, CSng(Replace(NewData, "%", String.Empty)))
 				End If
                 ' The sign is removed and then added back in the form the calculation writes and
                 ' NextButton_Click compares: "45", "45%" and "45 %" all show as "45 %".

@@ -17,10 +17,15 @@ Module Driver
                End Sub)
     End Sub
 
-    ''' <summary>Yes to the questions, No to the one that offers to adjust the weights.</summary>
+    ''' <summary>
+    ''' Yes to the questions, but to the offer to adjust the weights first Yes (back to the
+    ''' results), then No (on to the gains).
+    ''' </summary>
+    Private ReadOnly Adjust As New Queue(Of DialogResult)({DialogResult.Yes, DialogResult.No})
+
     Function Answer(ByVal text As String) As DialogResult
         Console.WriteLine("message: " & text.Replace(vbCrLf, " "))
-        If text.Contains("Do you want to manually adjust") Then Return DialogResult.No
+        If text.Contains("Do you want to manually adjust") Then Return Adjust.Dequeue()
         If text.Contains("?") Then Return DialogResult.Yes
         Return DialogResult.OK
     End Function
@@ -52,10 +57,12 @@ Module Driver
         wizard.NextButton.PerformClick()
         Ui.Enter(wizard.GridBoxA2, "abc", wizard.GridBoxA3)
         Show("A2", wizard.GridBoxA2.Text)
-        Ui.Enter(wizard.GridBoxE1, "50", wizard.GridBoxE2)
+        Ui.Enter(wizard.GridBoxA3, "30", wizard.GridBoxA2)
+        Show("A3", wizard.GridBoxA3.Text)
+        Ui.Enter(wizard.GridBoxA1, "50", wizard.GridBoxA2)
         wizard.NextButton.PerformClick()
         Show("results shown", wizard.pnlResults.Visible)
-        Ui.Enter(wizard.GridBoxE1, "100", wizard.GridBoxE2)
+        Ui.Enter(wizard.GridBoxA1, "100", wizard.GridBoxA2)
         wizard.NextButton.PerformClick()
         Show("gains shown", wizard.pnlGainTune.Visible)
 

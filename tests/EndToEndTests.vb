@@ -33,9 +33,8 @@ Public Class EndToEndTests
         File.Copy(boardFile, iniFile)
         Dim lines = RunDriver("finish", boardFile, iniFile, folder & "\log.txt")
 
-        Assert.Equal({"New weighting value is invalid",
-                      "Each temperature must have at least one fan controller with a weighting of 100%. Please adjust your matrix",
-                      "One or more values have changed.  Ok to update QST?"}, Messages(lines))
+        Dim adjust = "One or more temperatures is not responding to fan speed change and its weightings are thus set to zero. This may be due to a sensor error or the fans truly do not affect temperatures. It is recommended that each sensor have at least one Fan Controller with a weighting of 100%. Do you want to manually adjust the weightings?"
+        Assert.Equal({"New weighting value is invalid", adjust, adjust, "One or more values have changed.  Ok to update QST?"}, Messages(lines))
         Assert.Equal("True", Seen(lines, "next after weights"))
         Dim grid = (From row In "ABCDE" Select Seen(lines, "grid " & row).Split(";"c)).ToArray()
         For Each row In grid.Take(4)
@@ -44,6 +43,7 @@ Public Class EndToEndTests
         Assert.Equal({"0 %", "0 %", "0 %"}, grid(4))
         Assert.True(CInt(Seen(lines, "log lines")) > 100)
         Assert.Equal(grid(0)(1), Seen(lines, "A2"))
+        Assert.Equal("30 %", Seen(lines, "A3"))
         Assert.Equal("True", Seen(lines, "results shown"))
         Assert.Equal("True", Seen(lines, "gains shown"))
 
@@ -58,9 +58,9 @@ Public Class EndToEndTests
         Assert.Equal("92", Board.IniValue(saved, "Sensor2", "Limit"))
         Assert.Equal("1.5", Board.IniValue(saved, "Sensor0", "Kp"))
         Assert.Equal("450", Board.IniValue(saved, "Sensor0", "Kd"))
-        Assert.Equal(grid(0)(0).Replace(" %", ""), Board.IniValue(saved, "Controller0", "Weight0"))
+        Assert.Equal("100", Board.IniValue(saved, "Controller0", "Weight0"))
+        Assert.Equal("30", Board.IniValue(saved, "Controller2", "Weight0"))
         Assert.Equal(grid(2)(1).Replace(" %", ""), Board.IniValue(saved, "Controller1", "Weight2"))
-        Assert.Equal("100", Board.IniValue(saved, "Controller0", "Weight4"))
         Dim written = File.ReadAllText(iniFile)
         Assert.Equal("92", Board.IniValue(written, "Sensor2", "Limit"))
         Assert.Equal("450", Board.IniValue(written, "Sensor0", "Kd"))

@@ -7,6 +7,11 @@ Public Class RulesTests
         Return CType(GetType(frmWizard).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(wizard, args), Single(,))
     End Function
 
+    ''' <summary>A sensor's weights from the three controllers, to three places.</summary>
+    Private Shared Function Column(ByVal table As Single(,), ByVal sensor As Integer) As Single()
+        Return (From fan In {1, 2, 3} Select CSng(Math.Round(table(fan, sensor), 3))).ToArray()
+    End Function
+
     <Fact>
     Sub WeightsFollowTheCoolingAndAQuieterFanGainsWeight()
         Ui.Run(Sub()
@@ -20,11 +25,11 @@ Public Class RulesTests
                    Dim tests As Single()() = {Nothing, New Single() {0, 46, 55, 55, 30, 0},
                                               New Single() {0, 50.5, 46, 55, 30, 0}, New Single() {0, 55, 55, 40, 30, 0}}
                    Dim weights = Call_(wizard, "CalculateWeightings", baseline, tests)
-                   Assert.Equal({1.0F, 0.5F, 0.0F}, {weights(1, 1), weights(2, 1), weights(3, 1)})
-                   Assert.Equal({0.0F, 1.0F, 0.0F}, {weights(1, 2), weights(2, 2), weights(3, 2)})
-                   Assert.Equal({0.0F, 0.0F, 1.0F}, {weights(1, 3), weights(2, 3), weights(3, 3)})
-                   Assert.Equal({0.0F, 0.0F, 0.0F}, {weights(1, 4), weights(2, 4), weights(3, 4)})
-                   Assert.Equal({0.0F, 0.0F, 0.0F}, {weights(1, 5), weights(2, 5), weights(3, 5)})
+                   Assert.Equal({1.0F, 0.5F, 0.0F}, Column(weights, 1))
+                   Assert.Equal({0.0F, 1.0F, 0.0F}, Column(weights, 2))
+                   Assert.Equal({0.0F, 0.0F, 1.0F}, Column(weights, 3))
+                   Assert.Equal({0.0F, 0.0F, 0.0F}, Column(weights, 4))
+                   Assert.Equal({0.0F, 0.0F, 0.0F}, Column(weights, 5))
 
                    Dim kept = Call_(wizard, "ApplyAcoustics", weights.Clone())
                    Assert.Equal(weights, kept)
@@ -34,8 +39,8 @@ Public Class RulesTests
                    wizard.FanWeight2.Text = "20"
                    wizard.FanWeight3.Text = "40"
                    Dim quiet = Call_(wizard, "ApplyAcoustics", weights.Clone())
-                   Assert.Equal({1.0F, 1.0F, 0.0F}, {quiet(1, 1), quiet(2, 1), quiet(3, 1)})
-                   Assert.Equal({0.0F, 1.0F, 0.0F}, {quiet(1, 2), quiet(2, 2), quiet(3, 2)})
+                   Assert.Equal({1.0F, 1.0F, 0.0F}, Column(quiet, 1))
+                   Assert.Equal({0.0F, 1.0F, 0.0F}, Column(quiet, 2))
                End Sub)
     End Sub
 
