@@ -9,7 +9,8 @@ gcc -shared -fPIC -O2 -o build/libQstTune.so stubs/QstTune/qsttune.c -lm
 if [ "$1" = test ]; then
     dotnet build tests/Tests.vbproj -c Release -o build/tests -nologo -v q
     cp build/lib*.so build/tests/
+    # A home of their own keeps the wizard's registry changes out of the user's.
     export MONO_IOMAP=all
-    mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+    HOME="$PWD/build/tests/home" mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
         build/tests/Tests.exe -noshadow -parallel none
 fi

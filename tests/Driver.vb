@@ -8,6 +8,8 @@ Module Driver
 
     Sub Main(ByVal args() As String)
         Board.Prepare(args(1))
+        ' The desktop's screen saver is on, as the wizard finds it on Windows.
+        Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Control Panel\Desktop").SetValue("ScreenSaveActive", "1")
         Ui.Run(Sub()
                    Dim wizard = Ui.StartWizard()
                    Ui.SampleFaster(wizard)
@@ -59,6 +61,16 @@ Module Driver
         Show("A2", wizard.GridBoxA2.Text)
         Ui.Enter(wizard.GridBoxA3, "30", wizard.GridBoxA2)
         Show("A3", wizard.GridBoxA3.Text)
+        wizard.BackButton.PerformClick()
+        wizard.CalculateButton.PerformClick()
+        For Each row In "ABCDE"
+            Show("rerun " & row, String.Join(";", From column In "123" Select wizard.Controls.Find("GridBox" & row & column, True)(0).Text))
+        Next
+        Show("red after rerun", String.Join(";", From row In "ABCDE", column In "123"
+                                                 Let box = wizard.Controls.Find("GridBox" & row & column, True)(0)
+                                                 Where box.ForeColor = Color.Red Select box.Name))
+        wizard.NextButton.PerformClick()
+        Ui.Enter(wizard.GridBoxA3, "30", wizard.GridBoxA2)
         Ui.Enter(wizard.GridBoxA1, "50", wizard.GridBoxA2)
         wizard.NextButton.PerformClick()
         Show("results shown", wizard.pnlResults.Visible)
@@ -81,6 +93,7 @@ Module Driver
     End Sub
 
     Sub Close(ByVal wizard As frmWizard)
+        Show("screen saver while open", Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Control Panel\Desktop").GetValue("ScreenSaveActive"))
         wizard.NextButton.PerformClick()
         wizard.ScreenSaver.Checked = True
         wizard.NextButton.PerformClick()

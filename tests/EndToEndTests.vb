@@ -44,6 +44,15 @@ Public Class EndToEndTests
         Assert.True(CInt(Seen(lines, "log lines")) > 100)
         Assert.Equal(grid(0)(1), Seen(lines, "A2"))
         Assert.Equal("30 %", Seen(lines, "A3"))
+        ' A re-run marks red the cells whose weight it changed, and only those: A3 at least, as it
+        ' was edited between the runs.
+        Dim before = grid.Select(Function(row) row.ToArray()).ToArray()
+        before(0)(2) = "30 %"
+        Dim changed = From row In Enumerable.Range(0, 5), column In Enumerable.Range(0, 3)
+                      Where Seen(lines, "rerun " & "ABCDE"(row)).Split(";"c)(column) <> before(row)(column)
+                      Select "GridBox" & "ABCDE"(row) & (column + 1)
+        Assert.Contains("GridBoxA3", changed)
+        Assert.Equal(String.Join(";", changed), Seen(lines, "red after rerun"))
         Assert.Equal("True", Seen(lines, "results shown"))
         Assert.Equal("True", Seen(lines, "gains shown"))
 
@@ -67,12 +76,17 @@ Public Class EndToEndTests
     End Sub
 
     <Fact>
-    Sub ClosingWithUnsavedSettingsAsksAndSavesToTheBoard()
+    Sub ClosingWithUnsavedSettingsAsksSavesToTheBoardAndRestoresTheScreenSaver()
         Dim boardFile = Board.CopyBoard()
         Dim lines = RunDriver("close", boardFile)
         Assert.Equal({"Updated settings have not been saved to QST. Do you want to save these settings?",
                       "Updated settings have not been saved to the .INI file. Do you want to save these settings?"}, Messages(lines))
         Assert.Equal("88", Board.IniValue(File.ReadAllText(boardFile), "Sensor2", "Limit"))
+        ' The screen saver, off while the wizard ran, is on again in the registry it left.
+        Assert.Equal("0", Seen(lines, "screen saver while open"))
+        Dim desktop = XDocument.Load(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile),
+                                                  ".mono", "registry", "CurrentUser", "control panel", "desktop", "values.xml"))
+        Assert.Equal("1", desktop.Root.Elements("value").Single(Function(v) v.@name = "ScreenSaveActive").Value)
     End Sub
 
 End Class
