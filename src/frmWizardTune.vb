@@ -177,8 +177,8 @@ Partial Public Class frmWizard
     ''' <summary>
     ''' Returns SUCCESS when the watched temperatures and every fan's duty cycle are steady in the
     ''' same sample. Returns MIN when the 720-second deadline has passed. Returns USER_RETRY when
-    ''' TempAbort is set and a reading exceeds its sensor's limit. CPUOnly watches just CPUSensor; otherwise every
-    ''' responding sensor is watched.
+    ''' TempAbort is set and a reading exceeds its sensor's limit. CPUOnly watches just CPUSensor;
+    ''' otherwise every responding sensor is watched.
     ''' </summary>
     Private Function WaitForSteadyState(ByVal CPUOnly As Boolean, ByVal TempAbort As Boolean) As Integer
         Dim Fan As Integer

@@ -11,10 +11,12 @@ Module Driver
         ' The desktop's screen saver is on, as the wizard finds it on Windows.
         Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Control Panel\Desktop").SetValue("ScreenSaveActive", "1")
         Ui.Run(Sub()
-                   Dim wizard = Ui.StartWizard()
-                   Ui.SampleFaster(wizard)
                    Ui.Answering(AddressOf Answer, Sub()
-                                                      If args(0) = "finish" Then Finish(wizard, args(2), args(3)) Else Close(wizard)
+                                                      If args(0) = "finish" Then
+                                                          Finish(Ui.StartOnSensorPage(args(2), args(3)), args(3))
+                                                      Else
+                                                          Close(Ui.StartOnSensorPage())
+                                                      End If
                                                   End Sub)
                End Sub)
     End Sub
@@ -36,14 +38,19 @@ Module Driver
         Console.WriteLine(name & ": " & CStr(value))
     End Sub
 
-    Sub Finish(ByVal wizard As frmWizard, ByVal iniFile As String, ByVal logFile As String)
-        wizard.NextButton.PerformClick()
-        wizard.ScreenSaver.Checked = True
-        wizard.INIfileYN.Checked = True
-        wizard.INIFile.Text = iniFile
-        wizard.LogYN.Checked = True
-        wizard.LogFile.Text = logFile
-        wizard.NextButton.PerformClick()
+    Function Cell(ByVal wizard As frmWizard, ByVal row As Char, ByVal column As Char) As Control
+        Return wizard.Controls.Find("GridBox" & row & column, True)(0)
+    End Function
+
+    ''' <summary>Shows the weights of sensors 1 to 5 (rows A to E) for the three controllers.</summary>
+    Sub ShowGrid(ByVal wizard As frmWizard, ByVal name As String)
+        For Each row In "ABCDE"
+            Show(name & " " & row, String.Join(";", From column In "123" Select Cell(wizard, row, column).Text))
+        Next
+    End Sub
+
+    Sub Finish(ByVal wizard As frmWizard, ByVal logFile As String)
+        Ui.SampleFaster(wizard)
         Ui.Enter(wizard.Sensor3TempLimit, "92", wizard.Sensor4TempLimit)
         For page = 3 To 6
             wizard.NextButton.PerformClick()
@@ -51,9 +58,7 @@ Module Driver
 
         wizard.CalculateButton.PerformClick()
         Show("next after weights", wizard.NextButton.Enabled)
-        For Each row In "ABCDE"
-            Show("grid " & row, String.Join(";", From column In "123" Select wizard.Controls.Find("GridBox" & row & column, True)(0).Text))
-        Next
+        ShowGrid(wizard, "grid")
         Show("log lines", IO.File.ReadAllLines(logFile.Replace("\", "/")).Length)
 
         wizard.NextButton.PerformClick()
@@ -63,11 +68,9 @@ Module Driver
         Show("A3", wizard.GridBoxA3.Text)
         wizard.BackButton.PerformClick()
         wizard.CalculateButton.PerformClick()
-        For Each row In "ABCDE"
-            Show("rerun " & row, String.Join(";", From column In "123" Select wizard.Controls.Find("GridBox" & row & column, True)(0).Text))
-        Next
+        ShowGrid(wizard, "rerun")
         Show("red after rerun", String.Join(";", From row In "ABCDE", column In "123"
-                                                 Let box = wizard.Controls.Find("GridBox" & row & column, True)(0)
+                                                 Let box = Cell(wizard, row, column)
                                                  Where box.ForeColor = Color.Red Select box.Name))
         wizard.NextButton.PerformClick()
         Ui.Enter(wizard.GridBoxA3, "30", wizard.GridBoxA2)
@@ -94,9 +97,6 @@ Module Driver
 
     Sub Close(ByVal wizard As frmWizard)
         Show("screen saver while open", Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Control Panel\Desktop").GetValue("ScreenSaveActive"))
-        wizard.NextButton.PerformClick()
-        wizard.ScreenSaver.Checked = True
-        wizard.NextButton.PerformClick()
         Ui.Enter(wizard.Sensor3TempLimit, "88", wizard.Sensor4TempLimit)
         wizard.Close()
     End Sub

@@ -39,15 +39,19 @@ Module Ui
 
     ''' <summary>
     ''' Walks from the intro page through Tool Options (the screen-saver box ticked, optionally
-    ''' a settings file to load) to the sensor page, as a user does.
+    ''' a settings file to load and a data log) to the sensor page, as a user does.
     ''' </summary>
-    Function StartOnSensorPage(Optional ByVal iniFile As String = Nothing) As frmWizard
+    Function StartOnSensorPage(Optional ByVal iniFile As String = Nothing, Optional ByVal logFile As String = Nothing) As frmWizard
         Dim wizard = StartWizard()
         wizard.NextButton.PerformClick()
         wizard.ScreenSaver.Checked = True
         If iniFile IsNot Nothing Then
             wizard.INIfileYN.Checked = True
             wizard.INIFile.Text = iniFile
+        End If
+        If logFile IsNot Nothing Then
+            wizard.LogYN.Checked = True
+            wizard.LogFile.Text = logFile
         End If
         wizard.NextButton.PerformClick()
         Return wizard
