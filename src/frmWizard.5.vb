@@ -481,9 +481,10 @@ Partial Public Class frmWizard
         End If
         If INIUpdate.Checked = True Then WriteConfig(INIFile.Text)
         If NewINI.Checked = True Then
-            SaveFileDialog1.ShowDialog()
-            OutFile = SaveFileDialog1.FileName
-            WriteConfig(OutFile)
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                OutFile = SaveFileDialog1.FileName
+                WriteConfig(OutFile)
+            End If
         End If
 
         ' Close the plot window before End stops the process.

@@ -223,7 +223,7 @@ Partial Public Class frmWizard
             Next
 
             ' Increment progress bar
-            ProgressBar1.Value = CInt(ProgressBar1.Value + ProgressBarValue)
+            ProgressBar1.Value = CInt((k + 1) * ProgressBarValue)
         Next
 
         ' Calcluate weightings

@@ -85,6 +85,7 @@ Partial Public Class frmWizard
         e.Graphics.RotateTransform(-90)
         e.Graphics.DrawString("Increased Response", F, Brushes.Black, -248, 210)
         e.Graphics.RotateTransform(0)
+        F.Dispose()
     End Sub
 
     Private Sub FadeTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FadeTimer.Tick

@@ -1,8 +1,9 @@
 ''' <summary>
-''' The wizard run in a process of its own, for the jobs that end the program with End. The
-''' tests start it as "Tests.exe finish BOARD INI LOG" (every page to Finish) or
-''' "Tests.exe close BOARD" (a limit edited, then the window closed) and read what it prints:
-''' one "name: value" line for each thing seen, and each message box as "message: text".
+''' The wizard run in a process of its own, for the jobs that end the program with End and for
+''' boards other than the shipped one. The tests start it as "Tests.exe finish BOARD INI LOG"
+''' (every page to Finish), "Tests.exe close BOARD" (a limit edited, then the window closed) or
+''' "Tests.exe weights BOARD" (Calculate Weights) and read what it prints: one "name: value"
+''' line for each thing seen, and each message box or file dialog as "message: text".
 ''' </summary>
 Module Driver
 
@@ -14,6 +15,8 @@ Module Driver
                    Ui.Answering(AddressOf Answer, Sub()
                                                       If args(0) = "finish" Then
                                                           Finish(Ui.StartOnSensorPage(args(2), args(3)), args(3))
+                                                      ElseIf args(0) = "weights" Then
+                                                          Weights(Ui.StartOnSensorPage())
                                                       Else
                                                           Close(Ui.StartOnSensorPage())
                                                       End If
@@ -23,13 +26,14 @@ Module Driver
 
     ''' <summary>
     ''' Yes to the questions, but to the offer to adjust the weights first Yes (back to the
-    ''' results), then No (on to the gains).
+    ''' results), then No (on to the gains); Cancel to the file dialogs.
     ''' </summary>
     Private ReadOnly Adjust As New Queue(Of DialogResult)({DialogResult.Yes, DialogResult.No})
 
     Function Answer(ByVal text As String) As DialogResult
         Console.WriteLine("message: " & text.Replace(vbCrLf, " "))
         If text.Contains("Do you want to manually adjust") Then Return Adjust.Dequeue()
+        If text = "Save As" Then Return DialogResult.Cancel
         If text.Contains("?") Then Return DialogResult.Yes
         Return DialogResult.OK
     End Function
@@ -92,7 +96,17 @@ Module Driver
         wizard.NextButton.PerformClick()
         Show("board box", wizard.MEUpdate.Checked)
         Show("ini box", wizard.INIUpdate.Checked)
+        wizard.NewINI.Checked = True
         wizard.FinishButton.PerformClick()
+    End Sub
+
+    Sub Weights(ByVal wizard As frmWizard)
+        Ui.SampleFaster(wizard)
+        For page = 3 To 6
+            wizard.NextButton.PerformClick()
+        Next
+        wizard.CalculateButton.PerformClick()
+        Show("next after weights", wizard.NextButton.Enabled)
     End Sub
 
     Sub Close(ByVal wizard As frmWizard)

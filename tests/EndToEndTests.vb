@@ -34,7 +34,7 @@ Public Class EndToEndTests
         Dim lines = RunDriver("finish", boardFile, iniFile, folder & "\log.txt")
 
         Dim adjust = "One or more temperatures is not responding to fan speed change and its weightings are thus set to zero. This may be due to a sensor error or the fans truly do not affect temperatures. It is recommended that each sensor have at least one Fan Controller with a weighting of 100%. Do you want to manually adjust the weightings?"
-        Assert.Equal({"New weighting value is invalid", adjust, adjust, "One or more values have changed.  Ok to update QST?"}, Messages(lines))
+        Assert.Equal({"Save As", "New weighting value is invalid", adjust, adjust, "One or more values have changed.  Ok to update QST?", "Save As"}, Messages(lines))
         Assert.Equal("True", Seen(lines, "next after weights"))
         Dim grid = (From row In "ABCDE" Select Seen(lines, "grid " & row).Split(";"c)).ToArray()
         For Each row In grid.Take(4)
@@ -73,6 +73,21 @@ Public Class EndToEndTests
         Dim written = File.ReadAllText(iniFile)
         Assert.Equal("92", Board.IniValue(written, "Sensor2", "Limit"))
         Assert.Equal("450", Board.IniValue(written, "Sensor0", "Kd"))
+        ' The new .ini's save dialog, cancelled, writes nothing: not to the log the same dialog
+        ' was last opened for.
+        Assert.Null(Board.IniValue(File.ReadAllText(Path.Combine(folder, "log.txt")), "Sensor0", "Kd"))
+    End Sub
+
+    <Fact>
+    Sub WeightsRunToTheEndOnFiveControllers()
+        Dim boardFile = Board.CopyBoard()
+        Dim fiveControllers = File.ReadAllText(boardFile).Replace("Controllers=3", "Controllers=5")
+        For controller = 3 To 4
+            fiveControllers &= vbLf & "[Controller" & controller & "]" & vbLf & "Usage=6" & vbLf & "Min=20" & vbLf & "On=35" & vbLf & "Max=100" & vbLf
+        Next
+        File.WriteAllText(boardFile, fiveControllers)
+        Dim lines = RunDriver("weights", boardFile)
+        Assert.Equal("True", Seen(lines, "next after weights"))
     End Sub
 
     <Fact>

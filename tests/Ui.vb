@@ -39,7 +39,8 @@ Module Ui
 
     ''' <summary>
     ''' Walks from the intro page through Tool Options (the screen-saver box ticked, optionally
-    ''' a settings file to load and a data log) to the sensor page, as a user does.
+    ''' a settings file to load and a data log, typed, then its Browse dialog opened, which the
+    ''' caller answers) to the sensor page, as a user does.
     ''' </summary>
     Function StartOnSensorPage(Optional ByVal iniFile As String = Nothing, Optional ByVal logFile As String = Nothing) As frmWizard
         Dim wizard = StartWizard()
@@ -52,6 +53,7 @@ Module Ui
         If logFile IsNot Nothing Then
             wizard.LogYN.Checked = True
             wizard.LogFile.Text = logFile
+            wizard.LogBrowseButton.PerformClick()
         End If
         wizard.NextButton.PerformClick()
         Return wizard
@@ -69,16 +71,20 @@ Module Ui
 
     ''' <summary>
     ''' Runs body while answering each message box the program shows with what answer gives for
-    ''' its text; returns the texts in the order shown.
+    ''' its text, and each file dialog (Mono's DialogForm) for its title; returns them in the
+    ''' order shown.
     ''' </summary>
     Function Answering(ByVal answer As Func(Of String, DialogResult), ByVal body As Action) As List(Of String)
         Dim texts As New List(Of String)
         Dim answered As New HashSet(Of Form)
         Dim watcher As New System.Windows.Forms.Timer With {.Interval = 100}
+        ' A file dialog keeps its form from one showing to the next: it is answered again once hidden.
         AddHandler watcher.Tick, Sub()
+                                     answered.RemoveWhere(Function(form) Not form.Visible)
                                      For Each shown In Application.OpenForms.Cast(Of Form)().ToList()
-                                         If shown.GetType().Name = "MessageBoxForm" AndAlso answered.Add(shown) Then
-                                             Dim text = CStr(shown.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(shown))
+                                         Dim kind = shown.GetType().Name
+                                         If (kind = "MessageBoxForm" OrElse kind = "DialogForm") AndAlso shown.Visible AndAlso answered.Add(shown) Then
+                                             Dim text = If(kind = "DialogForm", shown.Text, CStr(shown.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(shown)))
                                              texts.Add(text)
                                              shown.DialogResult = answer(text)
                                          End If
