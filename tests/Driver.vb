@@ -54,14 +54,8 @@ Module Driver
     End Sub
 
     Sub Finish(ByVal wizard As frmWizard, ByVal logFile As String)
-        Ui.SampleFaster(wizard)
         Ui.Enter(wizard.Sensor3TempLimit, "92", wizard.Sensor4TempLimit)
-        For page = 3 To 6
-            wizard.NextButton.PerformClick()
-        Next
-
-        wizard.CalculateButton.PerformClick()
-        Show("next after weights", wizard.NextButton.Enabled)
+        Weights(wizard)
         ShowGrid(wizard, "grid")
         Show("log lines", IO.File.ReadAllLines(logFile.Replace("\", "/")).Length)
 
@@ -100,6 +94,7 @@ Module Driver
         wizard.FinishButton.PerformClick()
     End Sub
 
+    ''' <summary>From the sensor page on to Calculate Weights, run to its end.</summary>
     Sub Weights(ByVal wizard As frmWizard)
         Ui.SampleFaster(wizard)
         For page = 3 To 6
