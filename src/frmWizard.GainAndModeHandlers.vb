@@ -355,19 +355,19 @@ Partial Public Class frmWizard
         ' Presets form a grid: the first digit fixes P and I, and the second digit picks D.
         If Gain11.Checked Then
             PValue.Text = 2
-            IValue.Text = DSCALE
+            IValue.Text = 10
             DValue.Text = 267
         ElseIf Gain12.Checked Then
             PValue.Text = 2
-            IValue.Text = DSCALE
+            IValue.Text = 10
             DValue.Text = 400
         ElseIf Gain13.Checked Then
             PValue.Text = 2
-            IValue.Text = DSCALE
+            IValue.Text = 10
             DValue.Text = 600
         ElseIf Gain14.Checked Then
             PValue.Text = 2
-            IValue.Text = DSCALE
+            IValue.Text = 10
             DValue.Text = 800
         ElseIf Gain21.Checked Then
             PValue.Text = 1.5
@@ -420,7 +420,7 @@ Partial Public Class frmWizard
         End If
         ' The sliders hold P and I ×100 and D ×10. For Gain22 the targets are 150, 750 and 3000,
         ' and each target must lie within that slider's Minimum..Maximum or setting Value throws.
-        AnimateSliders(PValue.Text * 100, IValue.Text * 100, DValue.Text * 10)
+        AnimateSliders(PValue.Text * PSCALE, IValue.Text * ISCALE, DValue.Text * DSCALE)
         If OKToWrite Then
             ' Controller indexes are zero-based, so the gains go to CPUSensor - 1. OKToWrite gates
             ' every hardware write, so controls can be filled in without touching the device.
@@ -431,17 +431,17 @@ Partial Public Class frmWizard
     End Sub
 
     Private Sub Gain_SliderChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Proportional.Scroll, Integral.Scroll, Derivative.Scroll
-        PValue.Text = CInt(100 * Proportional.Value / 100) / 100
-        IValue.Text = CInt(100 * Integral.Value / 100) / 100
+        PValue.Text = CInt(100 * Proportional.Value / PSCALE) / 100
+        IValue.Text = CInt(100 * Integral.Value / ISCALE) / 100
         ' CInt rounds half to even, so a Derivative value of 2347 gives 234.7 and displays 235.
         ' Derivative stays in whole units on the slider's ×10 scale.
-        DValue.Text = CInt(Derivative.Value / 10)
+        DValue.Text = CInt(Derivative.Value / DSCALE)
         ' Writing the rounded text back snaps each slider to the shown value, for example
         ' Derivative 2347 becomes 2350, before CheckGainPreset runs and before the gains are
         ' written.
-        Proportional.Value = PValue.Text * 100
-        Integral.Value = IValue.Text * 100
-        Derivative.Value = DValue.Text * 10
+        Proportional.Value = PValue.Text * PSCALE
+        Integral.Value = IValue.Text * ISCALE
+        Derivative.Value = DValue.Text * DSCALE
         CheckGainPreset()
         If OKToWrite Then
             SetTempKp(CPUSensor - 1, PValue.Text)

@@ -414,8 +414,8 @@ Partial Public Class frmWizard
 	End Sub
 	
 	Private Sub Sensor11Use_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Sensor11Use.SelectedIndexChanged
-		frmPlot.Temperature.Channel(DSCALE).TitleText = CStr(Sensor11Use.SelectedItem)
-		If OKToWrite Then SetTempUsage(DSCALE, FindCorrectTempIndex(CStr(Sensor11Use.SelectedItem)))
+		frmPlot.Temperature.Channel(10).TitleText = CStr(Sensor11Use.SelectedItem)
+		If OKToWrite Then SetTempUsage(10, FindCorrectTempIndex(CStr(Sensor11Use.SelectedItem)))
 	End Sub
 	
 	Private Sub Sensor12Use_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Sensor12Use.SelectedIndexChanged
@@ -467,7 +467,7 @@ Partial Public Class frmWizard
 			OldText = Sensor9TempLimit.Text
 		End If
 		If Sensor10TempLimit.ContainsFocus = True Then
-			CurrentTempBox = DSCALE
+			CurrentTempBox = 10
 			OldText = Sensor10TempLimit.Text
 		End If
 		If Sensor11TempLimit.ContainsFocus = True Then
@@ -497,7 +497,7 @@ Partial Public Class frmWizard
 			If CurrentTempBox = 7 Then S = Sensor7TempLimit.Text
 			If CurrentTempBox = 8 Then S = Sensor8TempLimit.Text
 			If CurrentTempBox = 9 Then S = Sensor9TempLimit.Text
-			If CurrentTempBox = DSCALE Then S = Sensor10TempLimit.Text
+			If CurrentTempBox = 10 Then S = Sensor10TempLimit.Text
 			If CurrentTempBox = 11 Then S = Sensor11TempLimit.Text
 			If CurrentTempBox = 12 Then S = Sensor12TempLimit.Text
 			

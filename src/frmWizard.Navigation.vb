@@ -36,7 +36,7 @@ Partial Public Class frmWizard
         Me.Location = New Drawing.Point((ScreenSize.Width - 600) / 2, (ScreenSize.Height - 535) / 2)
 
         PLabelLow.Text = KPMIN
-        PLabelHigh.Text = 3.0F
+        PLabelHigh.Text = KPMAX
         ILabelLow.Text = KIMIN
         ILabelHigh.Text = KIMAX
         DLabelLow.Text = KDMIN

@@ -41,7 +41,7 @@ Partial Public Class frmWizard
             frmPlot.FanRPM.Channel(0).TitleText = CType(Fan1Use.SelectedItem, String)
             ' A reading of exactly -1000 hides both the curve and its legend entry. This only ever
             ' hides channels, so a channel hidden on an earlier load stays hidden here.
-            If GetFanReading(0) = -1000 Then
+            If GetFanReading(0) = READING_UNAVAILABLE Then
                 frmPlot.FanRPM.Channel(0).Visible = False
                 frmPlot.FanRPM.Channel(0).VisibleInLegend = False
             End If
@@ -50,7 +50,7 @@ Partial Public Class frmWizard
             Fan2Enable.Checked = True
             Fan2Use.SelectedIndex = GetFanUsage(1)
             frmPlot.FanRPM.Channel(1).TitleText = CType(Fan2Use.SelectedItem, String)
-            If GetFanReading(1) = -1000 Then
+            If GetFanReading(1) = READING_UNAVAILABLE Then
 
                 frmPlot.FanRPM.Channel(1).Visible = False
 
@@ -63,7 +63,7 @@ Partial Public Class frmWizard
             Fan3Enable.Checked = True
             Fan3Use.SelectedIndex = GetFanUsage(2)
             frmPlot.FanRPM.Channel(2).TitleText = CType(Fan3Use.SelectedItem, String)
-            If GetFanReading(2) = -1000 Then
+            If GetFanReading(2) = READING_UNAVAILABLE Then
 
                 frmPlot.FanRPM.Channel(2).Visible = False
 
@@ -76,7 +76,7 @@ Partial Public Class frmWizard
             Fan4Enable.Checked = True
             Fan4Use.SelectedIndex = GetFanUsage(3)
             frmPlot.FanRPM.Channel(3).TitleText = CType(Fan4Use.SelectedItem, String)
-            If GetFanReading(3) = -1000 Then
+            If GetFanReading(3) = READING_UNAVAILABLE Then
 
                 frmPlot.FanRPM.Channel(3).Visible = False
 
@@ -88,7 +88,7 @@ Partial Public Class frmWizard
             Fan5Enable.Checked = True
             Fan5Use.SelectedIndex = GetFanUsage(4)
             frmPlot.FanRPM.Channel(4).TitleText = CType(Fan5Use.SelectedItem, String)
-            If GetFanReading(4) = -1000 Then
+            If GetFanReading(4) = READING_UNAVAILABLE Then
 
                 frmPlot.FanRPM.Channel(4).Visible = False
 
@@ -100,7 +100,7 @@ Partial Public Class frmWizard
             Fan6Enable.Checked = True
             Fan6Use.SelectedIndex = GetFanUsage(5)
             frmPlot.FanRPM.Channel(5).TitleText = CType(Fan6Use.SelectedItem, String)
-            If GetFanReading(5) = -1000 Then
+            If GetFanReading(5) = READING_UNAVAILABLE Then
 
                 frmPlot.FanRPM.Channel(5).Visible = False
 
@@ -113,7 +113,7 @@ Partial Public Class frmWizard
             Fan7Enable.Checked = True
             Fan7Use.SelectedIndex = GetFanUsage(6)
             frmPlot.FanRPM.Channel(6).TitleText = CType(Fan7Use.SelectedItem, String)
-            If GetFanReading(6) = -1000 Then
+            If GetFanReading(6) = READING_UNAVAILABLE Then
 
                 frmPlot.FanRPM.Channel(6).Visible = False
 
@@ -125,7 +125,7 @@ Partial Public Class frmWizard
             Fan8Enable.Checked = True
             Fan8Use.SelectedIndex = GetFanUsage(7)
             frmPlot.FanRPM.Channel(7).TitleText = CType(Fan8Use.SelectedItem, String)
-            If GetFanReading(7) = -1000 Then
+            If GetFanReading(7) = READING_UNAVAILABLE Then
 
                 frmPlot.FanRPM.Channel(7).Visible = False
 
@@ -174,7 +174,7 @@ Partial Public Class frmWizard
             Fan1Mode.SelectedIndex = GetPWMMode(0)
             ' The live duty value is checked only for the -1000 marker. A present controller with
             ' that value keeps its title but its curve and legend entry are hidden.
-            If GetPWMDuty(0) = -1000 Then
+            If GetPWMDuty(0) = READING_UNAVAILABLE Then
 
                 frmPlot.FanPWM.Channel(0).Visible = False
 
@@ -218,7 +218,7 @@ Partial Public Class frmWizard
             Fan2MinDC.Text = CType(GetPWMDutyMin(1), String)
             Fan2MaxDC.Text = CType(GetPWMDutyMax(1), String)
             Fan2Mode.SelectedIndex = GetPWMMode(1)
-            If GetPWMDuty(1) = -1000 Then
+            If GetPWMDuty(1) = READING_UNAVAILABLE Then
 
                 frmPlot.FanPWM.Channel(1).Visible = False
 
@@ -253,7 +253,7 @@ Partial Public Class frmWizard
             Fan3MinDC.Text = CType(GetPWMDutyMin(2), String)
             Fan3MaxDC.Text = CType(GetPWMDutyMax(2), String)
             Fan3Mode.SelectedIndex = GetPWMMode(2)
-            If GetPWMDuty(2) = -1000 Then
+            If GetPWMDuty(2) = READING_UNAVAILABLE Then
 
                 frmPlot.FanPWM.Channel(2).Visible = False
 
@@ -288,7 +288,7 @@ Partial Public Class frmWizard
             Fan4MinDC.Text = CType(GetPWMDutyMin(3), String)
             Fan4MaxDC.Text = CType(GetPWMDutyMax(3), String)
             Fan4Mode.SelectedIndex = GetPWMMode(3)
-            If GetPWMDuty(3) = -1000 Then
+            If GetPWMDuty(3) = READING_UNAVAILABLE Then
 
                 frmPlot.FanPWM.Channel(3).Visible = False
 
@@ -322,7 +322,7 @@ Partial Public Class frmWizard
             Fan5MinDC.Text = CType(GetPWMDutyMin(4), String)
             Fan5MaxDC.Text = CType(GetPWMDutyMax(4), String)
             Fan5Mode.SelectedIndex = GetPWMMode(4)
-            If GetPWMDuty(4) = -1000 Then
+            If GetPWMDuty(4) = READING_UNAVAILABLE Then
 
                 frmPlot.FanPWM.Channel(4).Visible = False
 
@@ -356,7 +356,7 @@ Partial Public Class frmWizard
             Fan6MinDC.Text = CType(GetPWMDutyMin(5), String)
             Fan6MaxDC.Text = CType(GetPWMDutyMax(5), String)
             Fan6Mode.SelectedIndex = GetPWMMode(5)
-            If GetPWMDuty(5) = -1000 Then
+            If GetPWMDuty(5) = READING_UNAVAILABLE Then
 
                 frmPlot.FanPWM.Channel(5).Visible = False
 
@@ -390,7 +390,7 @@ Partial Public Class frmWizard
             Fan7MinDC.Text = CType(GetPWMDutyMin(6), String)
             Fan7MaxDC.Text = CType(GetPWMDutyMax(6), String)
             Fan7Mode.SelectedIndex = GetPWMMode(6)
-            If GetPWMDuty(6) = -1000 Then
+            If GetPWMDuty(6) = READING_UNAVAILABLE Then
 
                 frmPlot.FanPWM.Channel(6).Visible = False
 
@@ -424,7 +424,7 @@ Partial Public Class frmWizard
             Fan8MinDC.Text = CType(GetPWMDutyMin(7), String)
             Fan8MaxDC.Text = CType(GetPWMDutyMax(7), String)
             Fan8Mode.SelectedIndex = GetPWMMode(7)
-            If GetPWMDuty(7) = -1000 Then
+            If GetPWMDuty(7) = READING_UNAVAILABLE Then
 
                 frmPlot.FanPWM.Channel(7).Visible = False
 
@@ -507,36 +507,36 @@ Partial Public Class frmWizard
 		' Each gain is clamped to its slider's range before any slider Value is set, so the Value
 		' assignments below stay within Minimum to Maximum. Text that will not convert to a number
 		' throws here.
-		If CType(PValue.Text, Single) < Proportional.Minimum / 100 Then
-			PValue.Text = CType(Proportional.Minimum / 100, String)
+		If CType(PValue.Text, Single) < Proportional.Minimum / PSCALE Then
+			PValue.Text = CType(Proportional.Minimum / PSCALE, String)
 		End If
 		
-		If CType(PValue.Text, Single) > Proportional.Maximum / 100 Then
-			PValue.Text = CType(Proportional.Maximum / 100, String)
+		If CType(PValue.Text, Single) > Proportional.Maximum / PSCALE Then
+			PValue.Text = CType(Proportional.Maximum / PSCALE, String)
 		End If
 		
-		If CType(IValue.Text, Single) < Integral.Minimum / 100 Then
-			IValue.Text = CType(Integral.Minimum / 100, String)
+		If CType(IValue.Text, Single) < Integral.Minimum / ISCALE Then
+			IValue.Text = CType(Integral.Minimum / ISCALE, String)
 		End If
 		
-		If CType(IValue.Text, Single) > Integral.Maximum / 100 Then
-			IValue.Text = CType(Integral.Maximum / 100, String)
+		If CType(IValue.Text, Single) > Integral.Maximum / ISCALE Then
+			IValue.Text = CType(Integral.Maximum / ISCALE, String)
 		End If
 		
-		If CType(DValue.Text, Single) < Derivative.Minimum / 10 Then
-			DValue.Text = CType(Derivative.Minimum / 10, String)
+		If CType(DValue.Text, Single) < Derivative.Minimum / DSCALE Then
+			DValue.Text = CType(Derivative.Minimum / DSCALE, String)
 		End If
 		
-		If CType(DValue.Text, Single) > Derivative.Maximum / 10 Then
-			DValue.Text = CType(Derivative.Maximum / 10, String)
+		If CType(DValue.Text, Single) > Derivative.Maximum / DSCALE Then
+			DValue.Text = CType(Derivative.Maximum / DSCALE, String)
 		End If
 		
 		' Slider units are hundredths of the gain, for example P = 1.37 gives 137. CInt rounds
 		' halves to even, so 0.125 gives 12, and the slider can differ slightly from the text.
-		Proportional.Value = CInt(CDbl(PValue.Text) * 100)
-		Integral.Value = CInt(CDbl(IValue.Text) * 100)
+		Proportional.Value = CInt(CDbl(PValue.Text) * PSCALE)
+		Integral.Value = CInt(CDbl(IValue.Text) * ISCALE)
 		' Here D is in tenths, for example D = 2.5 gives 25.
-		Derivative.Value = CInt(CDbl(DValue.Text) * 10)
+		Derivative.Value = CInt(CDbl(DValue.Text) * DSCALE)
 		
 		' This must run last, after all three sliders hold their final values.
 		CheckGainPreset()

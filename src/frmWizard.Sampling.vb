@@ -89,7 +89,7 @@ Partial Public Class frmWizard
     End Sub
 
     Private Sub FadeTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FadeTimer.Tick
-        TimerCount = TimerCount + DSCALE
+        TimerCount = TimerCount + 10
     End Sub
 
     ''' <summary>
@@ -110,19 +110,19 @@ Partial Public Class frmWizard
         For Index As Integer = 1 To SensorCount
             ' A reading of -1000 is skipped rather than plotted, leaving a gap in that channel at
             ' this x.
-            If TemperatureReadings(Index) <> -1000 Then
+            If TemperatureReadings(Index) <> READING_UNAVAILABLE Then
                 frmPlot.Temperature.Channel(Index - 1).AddXY(PointCounter, TemperatureReadings(Index))
             End If
         Next Index
 
         For Index As Integer = 1 To FCCount
-            If PWMReadings(Index) <> -1000 Then
+            If PWMReadings(Index) <> READING_UNAVAILABLE Then
                 frmPlot.FanPWM.Channel(Index - 1).AddXY(PointCounter, PWMReadings(Index))
             End If
         Next Index
 
         For Index As Integer = 1 To FanCount
-            If RPMReadings(Index) <> -1000 Then
+            If RPMReadings(Index) <> READING_UNAVAILABLE Then
                 frmPlot.FanRPM.Channel(Index - 1).AddXY(PointCounter, RPMReadings(Index))
             End If
         Next Index

@@ -321,7 +321,7 @@ Partial Public Class frmWizard
 	
 	''' <summary>
 	''' Same pattern for sensor 10: row J, chart channel 9 and ReenableTemp/DisableTemp index 9. The
-	''' response flag is read from TemperatureDB(DSCALE), so changing DSCALE moves this lookup.
+	''' response flag is read from TemperatureDB(10).
 	''' </summary>
 	Private Sub Sensor10Enable_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Sensor10Enable.CheckedChanged
 		
@@ -333,17 +333,17 @@ Partial Public Class frmWizard
 			Sensor10TempLimit.Enabled = True
 			Sensor10TempLabel.Enabled = True
 			
-			If FC1Enable.Checked = True And TemperatureDB(DSCALE).Response Then GridBoxJ1.Enabled = True
-			If FC2Enable.Checked = True And TemperatureDB(DSCALE).Response Then GridBoxJ2.Enabled = True
-			If FC3Enable.Checked = True And TemperatureDB(DSCALE).Response Then GridBoxJ3.Enabled = True
-			If FC4Enable.Checked = True And TemperatureDB(DSCALE).Response Then GridBoxJ4.Enabled = True
-			If FC5Enable.Checked = True And TemperatureDB(DSCALE).Response Then GridBoxJ5.Enabled = True
-			If FC6Enable.Checked = True And TemperatureDB(DSCALE).Response Then GridBoxJ6.Enabled = True
-			If FC7Enable.Checked = True And TemperatureDB(DSCALE).Response Then GridBoxJ7.Enabled = True
-			If FC8Enable.Checked = True And TemperatureDB(DSCALE).Response Then GridBoxJ8.Enabled = True
+			If FC1Enable.Checked = True And TemperatureDB(10).Response Then GridBoxJ1.Enabled = True
+			If FC2Enable.Checked = True And TemperatureDB(10).Response Then GridBoxJ2.Enabled = True
+			If FC3Enable.Checked = True And TemperatureDB(10).Response Then GridBoxJ3.Enabled = True
+			If FC4Enable.Checked = True And TemperatureDB(10).Response Then GridBoxJ4.Enabled = True
+			If FC5Enable.Checked = True And TemperatureDB(10).Response Then GridBoxJ5.Enabled = True
+			If FC6Enable.Checked = True And TemperatureDB(10).Response Then GridBoxJ6.Enabled = True
+			If FC7Enable.Checked = True And TemperatureDB(10).Response Then GridBoxJ7.Enabled = True
+			If FC8Enable.Checked = True And TemperatureDB(10).Response Then GridBoxJ8.Enabled = True
 			
-			If TemperatureDB(DSCALE).Response Then frmPlot.Temperature.Channel(9).Visible = True
-			If TemperatureDB(DSCALE).Response Then frmPlot.Temperature.Channel(9).VisibleInLegend = True
+			If TemperatureDB(10).Response Then frmPlot.Temperature.Channel(9).Visible = True
+			If TemperatureDB(10).Response Then frmPlot.Temperature.Channel(9).VisibleInLegend = True
 			
 			If OKToWrite = True Then
 				ReenableTemp(9)
@@ -380,7 +380,7 @@ Partial Public Class frmWizard
 	
 	''' <summary>
 	''' Same pattern for sensor 11: row K and TemperatureDB(11). The chart channel and the
-	''' ReenableTemp/DisableTemp index are DSCALE, so changing that constant moves them.
+	''' ReenableTemp/DisableTemp index are 10.
 	''' </summary>
 	Private Sub Sensor11Enable_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Sensor11Enable.CheckedChanged
 		
@@ -401,11 +401,11 @@ Partial Public Class frmWizard
 			If FC7Enable.Checked = True And TemperatureDB(11).Response Then GridBoxK7.Enabled = True
 			If FC8Enable.Checked = True And TemperatureDB(11).Response Then GridBoxK8.Enabled = True
 			
-			If TemperatureDB(11).Response Then frmPlot.Temperature.Channel(DSCALE).Visible = True
-			If TemperatureDB(11).Response Then frmPlot.Temperature.Channel(DSCALE).VisibleInLegend = True
+			If TemperatureDB(11).Response Then frmPlot.Temperature.Channel(10).Visible = True
+			If TemperatureDB(11).Response Then frmPlot.Temperature.Channel(10).VisibleInLegend = True
 			
 			If OKToWrite = True Then
-				ReenableTemp(DSCALE)
+				ReenableTemp(10)
 			End If
 			
 		Else
@@ -426,11 +426,11 @@ Partial Public Class frmWizard
 				GridBoxK7.Enabled = False
 				GridBoxK8.Enabled = False
 				
-				frmPlot.Temperature.Channel(DSCALE).Visible = False
-				frmPlot.Temperature.Channel(DSCALE).VisibleInLegend = False
+				frmPlot.Temperature.Channel(10).Visible = False
+				frmPlot.Temperature.Channel(10).VisibleInLegend = False
 				
 				If OKToWrite = True Then
-					DisableTemp(DSCALE)
+					DisableTemp(10)
 				End If
 				
 			End If

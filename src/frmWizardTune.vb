@@ -176,36 +176,31 @@ Partial Public Class frmWizard
 
     ''' <summary>
     ''' Returns SUCCESS when the watched temperatures and every fan's duty cycle are steady in the
-    ''' same sample. Returns MIN when the 720-second deadline has passed. Returns USER_RETRY when
-    ''' TempAbort is set and a reading exceeds its sensor's limit. CPUOnly watches just CPUSensor;
-    ''' otherwise every responding sensor is watched.
+    ''' same sample. Returns MIN when the deadline of STABLE_TIMEOUT seconds has passed. Returns
+    ''' USER_RETRY when TempAbort is set and a reading exceeds its sensor's limit. CPUOnly watches
+    ''' just CPUSensor; otherwise every responding sensor is watched.
     ''' </summary>
     Private Function WaitForSteadyState(ByVal CPUOnly As Boolean, ByVal TempAbort As Boolean) As Integer
         Dim Fan As Integer
         Dim Sensor As Integer
         Dim I As Integer
-        Dim J As Integer
         Dim SteadyState As Boolean
         Dim PWMSteadyCount As Integer
         Dim SensorSteadyCount As Integer
-        Dim TimeOutCount As Integer
-        Dim PWMSteady As Boolean
+        Dim NoResponseCount As Integer
         Dim TimeOut As Date
-        Dim TimeOutExpired As Boolean
 
-        PWMSteady = False
-        TimeOutExpired = False
-        TimeOut = Now().AddSeconds(720)
+        TimeOut = Now().AddSeconds(STABLE_TIMEOUT)
         If CPUOnly Then
             InitTemperatureDB(CPUSensor)
 
             For Fan = 1 To FCCount
                 InitPWMDB(Fan)
             Next Fan
-            ' The first 120 samples only fill the history, and steadiness is not tested until they
-            ' are in. The deadline is not checked during this fill, so the fill can run past 720
-            ' seconds.
-            For I = 0 To 119
+            ' The first STABLE_WINDOW_SIZE samples only fill the history, and steadiness is not
+            ' tested until they are in. The deadline is not checked during this fill, so the fill
+            ' can run past STABLE_TIMEOUT seconds.
+            For I = 0 To STABLE_WINDOW_SIZE - 1
                 ' DoEvents keeps the form responsive while this waits for FreshSample to become
                 ' True. The wait has no time limit of its own.
                 While FreshSample = False
@@ -240,13 +235,13 @@ Partial Public Class frmWizard
                 If Now > TimeOut Then
                     Return (ReturnCodes.MIN)
                 End If
-                ' Steady means the slope stays within plus or minus 0.01 and the standard
-                ' deviation stays under 0.5. Fans use the same slope band with PWM_STABLE_STDEV
-                ' instead.
-                If TemperatureDB(CPUSensor).TemperatureSlope < 0.01F And TemperatureDB(CPUSensor).TemperatureSlope > -0.01F And TemperatureDB(CPUSensor).TemperatureStDev < 0.5F Then SteadyState = True
+                ' Steady means the slope stays within plus or minus TEMP_STABLE_SLOPE and the
+                ' standard deviation stays under TEMP_STABLE_STDEV. Fans use PWM_STABLE_SLOPE and
+                ' PWM_STABLE_STDEV instead.
+                If TemperatureDB(CPUSensor).TemperatureSlope < TEMP_STABLE_SLOPE And TemperatureDB(CPUSensor).TemperatureSlope > -TEMP_STABLE_SLOPE And TemperatureDB(CPUSensor).TemperatureStDev < TEMP_STABLE_STDEV Then SteadyState = True
                 For Fan = 1 To FCCount
                     ProcessPWMSample(Fan)
-                    If PWMDB(Fan).PWMSlope < 0.01F And PWMDB(Fan).PWMSlope > -0.01F And PWMDB(Fan).PWMStDev < PWM_STABLE_STDEV Then
+                    If PWMDB(Fan).PWMSlope < PWM_STABLE_SLOPE And PWMDB(Fan).PWMSlope > -PWM_STABLE_SLOPE And PWMDB(Fan).PWMStDev < PWM_STABLE_STDEV Then
                         PWMSteadyCount = PWMSteadyCount + 1
                     End If
                 Next Fan
@@ -262,7 +257,7 @@ Partial Public Class frmWizard
             For Fan = 1 To FCCount
                 InitPWMDB(Fan)
             Next Fan
-            For I = 0 To 119
+            For I = 0 To STABLE_WINDOW_SIZE - 1
                 While FreshSample = False
                     My.Application.DoEvents()
                     Thread.Sleep(100)
@@ -288,7 +283,7 @@ Partial Public Class frmWizard
 
             While (1)
                 SensorSteadyCount = 0
-                TimeOutCount = 0
+                NoResponseCount = 0
                 PWMSteadyCount = 0
                 While FreshSample = False
                     My.Application.DoEvents()
@@ -309,25 +304,25 @@ Partial Public Class frmWizard
                         Return (ReturnCodes.MIN)
                     End If
                     If TemperatureDB(Sensor).Response Then
-                        If TemperatureDB(Sensor).TemperatureSlope < 0.01F And TemperatureDB(Sensor).TemperatureSlope > -0.01F And TemperatureDB(Sensor).TemperatureStDev < 0.5F Then
+                        If TemperatureDB(Sensor).TemperatureSlope < TEMP_STABLE_SLOPE And TemperatureDB(Sensor).TemperatureSlope > -TEMP_STABLE_SLOPE And TemperatureDB(Sensor).TemperatureStDev < TEMP_STABLE_STDEV Then
                             SensorSteadyCount = SensorSteadyCount + 1
                         End If
                     Else
                         ' Non-responding sensors are counted here so they never hold back the
                         ' steady result.
-                        TimeOutCount = TimeOutCount + 1
+                        NoResponseCount = NoResponseCount + 1
                     End If
                 Next Sensor
 
                 For Fan = 1 To FCCount
                     ProcessPWMSample(Fan)
-                    If PWMDB(Fan).PWMSlope < 0.01F And PWMDB(Fan).PWMSlope > -0.01F And PWMDB(Fan).PWMStDev < PWM_STABLE_STDEV Then
+                    If PWMDB(Fan).PWMSlope < PWM_STABLE_SLOPE And PWMDB(Fan).PWMSlope > -PWM_STABLE_SLOPE And PWMDB(Fan).PWMStDev < PWM_STABLE_STDEV Then
                         PWMSteadyCount = PWMSteadyCount + 1
                     End If
                 Next Fan
                 ' The steady result needs every sensor either steady or non-responding, and every
                 ' fan steady.
-                If (SensorSteadyCount + TimeOutCount) = SensorCount And PWMSteadyCount = FCCount Then
+                If (SensorSteadyCount + NoResponseCount) = SensorCount And PWMSteadyCount = FCCount Then
                     Return (ReturnCodes.SUCCESS)
                 End If
             End While
@@ -342,7 +337,6 @@ Partial Public Class frmWizard
     Private Sub LoadpnlTempDefaults()
 
         Dim Temp As Single
-        Dim TempDouble1, TempDouble2 As Object
         ' Clearing and disabling all twelve first leaves sensors beyond SensorCount unchecked and
         ' unusable.
         Sensor1Enable.Checked = False
@@ -376,7 +370,7 @@ Partial Public Class frmWizard
             Temp = GetTempLimit(0)
             ' -1000 marks a sensor with no reading. Its Response is False, its limit shows NA and
             ' its plot channel is hidden, yet its checkbox is still checked and enabled.
-            If Temp = -1000 Then
+            If Temp = READING_UNAVAILABLE Then
                 TemperatureDB(1).Response = False
                 Sensor1TempLimit.Text = "NA"
                 Sensor1TempLimit.Enabled = False
@@ -393,7 +387,7 @@ Partial Public Class frmWizard
         End If
         If SensorCount >= 2 Then
             Temp = GetTempLimit(1)
-            If Temp = -1000 Then
+            If Temp = READING_UNAVAILABLE Then
                 TemperatureDB(2).Response = False
                 Sensor2TempLimit.Text = "NA"
                 Sensor2TempLimit.Enabled = False
@@ -410,7 +404,7 @@ Partial Public Class frmWizard
         End If
         If SensorCount >= 3 Then
             Temp = GetTempLimit(2)
-            If Temp = -1000 Then
+            If Temp = READING_UNAVAILABLE Then
                 TemperatureDB(3).Response = False
                 Sensor3TempLimit.Text = "NA"
                 Sensor3TempLimit.Enabled = False
@@ -428,7 +422,7 @@ Partial Public Class frmWizard
 
         If SensorCount >= 4 Then
             Temp = GetTempLimit(3)
-            If Temp = -1000 Then
+            If Temp = READING_UNAVAILABLE Then
                 TemperatureDB(4).Response = False
                 Sensor4TempLimit.Text = "NA"
                 Sensor4TempLimit.Enabled = False
@@ -446,7 +440,7 @@ Partial Public Class frmWizard
 
         If SensorCount >= 5 Then
             Temp = GetTempLimit(4)
-            If Temp = -1000 Then
+            If Temp = READING_UNAVAILABLE Then
                 TemperatureDB(5).Response = False
                 Sensor5TempLimit.Text = "NA"
                 Sensor5TempLimit.Enabled = False
@@ -464,7 +458,7 @@ Partial Public Class frmWizard
 
         If SensorCount >= 6 Then
             Temp = GetTempLimit(5)
-            If Temp = -1000 Then
+            If Temp = READING_UNAVAILABLE Then
                 TemperatureDB(6).Response = False
                 Sensor6TempLimit.Text = "NA"
                 Sensor6TempLimit.Enabled = False
@@ -482,7 +476,7 @@ Partial Public Class frmWizard
 
         If SensorCount >= 7 Then
             Temp = GetTempLimit(6)
-            If Temp = -1000 Then
+            If Temp = READING_UNAVAILABLE Then
                 TemperatureDB(7).Response = False
                 Sensor7TempLimit.Text = "NA"
                 Sensor7TempLimit.Enabled = False
@@ -500,7 +494,7 @@ Partial Public Class frmWizard
 
         If SensorCount >= 8 Then
             Temp = GetTempLimit(7)
-            If Temp = -1000 Then
+            If Temp = READING_UNAVAILABLE Then
                 TemperatureDB(8).Response = False
                 Sensor8TempLimit.Text = "NA"
                 Sensor8TempLimit.Enabled = False
@@ -518,7 +512,7 @@ Partial Public Class frmWizard
 
         If SensorCount >= 9 Then
             Temp = GetTempLimit(8)
-            If Temp = -1000 Then
+            If Temp = READING_UNAVAILABLE Then
                 TemperatureDB(9).Response = False
                 Sensor9TempLimit.Text = "NA"
                 Sensor9TempLimit.Enabled = False
@@ -536,7 +530,7 @@ Partial Public Class frmWizard
 
         If SensorCount >= 10 Then
             Temp = GetTempLimit(9)
-            If Temp = -1000 Then
+            If Temp = READING_UNAVAILABLE Then
                 TemperatureDB(10).Response = False
                 Sensor10TempLimit.Text = "NA"
                 Sensor10TempLimit.Enabled = False
@@ -555,7 +549,7 @@ Partial Public Class frmWizard
 
         If SensorCount >= 11 Then
             Temp = GetTempLimit(10)
-            If Temp = -1000 Then
+            If Temp = READING_UNAVAILABLE Then
                 TemperatureDB(11).Response = False
                 Sensor11TempLimit.Text = "NA"
                 Sensor11TempLimit.Enabled = False
@@ -574,7 +568,7 @@ Partial Public Class frmWizard
 
         If SensorCount >= 12 Then
             Temp = GetTempLimit(11)
-            If Temp = -1000 Then
+            If Temp = READING_UNAVAILABLE Then
                 TemperatureDB(12).Response = False
                 Sensor12TempLimit.Text = "NA"
                 Sensor12TempLimit.Enabled = False
@@ -595,8 +589,6 @@ Partial Public Class frmWizard
         ' The CPU sensor's limit now includes the GetCPUTcontrol() offset, so a limit of 70 with
         ' 15 returned becomes 85. The offset is added after the loop above has set the unadjusted
         ' limit.
-        TempDouble1 = TemperatureDB(CPUSensor).TemperatureLimit
-        TempDouble2 = GetCPUTcontrol()
         ' The adjusted CPU limit replaces the text shown for that sensor. A CPUSensor outside 1 to
         ' 12 leaves every box unchanged.
         Select Case CPUSensor
