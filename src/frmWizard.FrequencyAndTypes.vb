@@ -7,7 +7,7 @@ Imports Microsoft.Win32
 Imports System.IO.StringWriter
 Imports System.IO.MemoryStream
 Imports System.Xml.XPath
-Imports iPlotLib
+Imports iPlotLibrary
 Partial Public Class frmWizard
 	Inherits System.Windows.Forms.Form
 	

@@ -103,7 +103,7 @@ Partial Public Class frmWizard
         Next
     End Sub
 
-    Private Sub frmMain_closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
+    Private Sub frmWizard_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
         ' Because e.Cancel is never set, the form always closes after KillMe returns.
         KillMe()
     End Sub
@@ -202,20 +202,20 @@ Partial Public Class frmWizard
     End Sub
 
     Function EnableScreenSaver(ByVal enable As Boolean) As Boolean
-        Dim rkApp As Microsoft.Win32.RegistryKey
+        Dim DesktopKey As Microsoft.Win32.RegistryKey
         Dim old As String
         ' OpenSubKey returns Nothing when the key is absent, so this key must exist for the calls
         ' below to work.
-        rkApp = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Control Panel\Desktop", True)
+        DesktopKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Control Panel\Desktop", True)
         ' The previous value is returned so the caller can restore it. As a Boolean, "1" converts
         ' to True, "0" to False, and a missing value to False.
-        old = rkApp.GetValue("ScreenSaveActive")
+        old = DesktopKey.GetValue("ScreenSaveActive")
         If enable Then
-            rkApp.SetValue("ScreenSaveActive", "1")
+            DesktopKey.SetValue("ScreenSaveActive", "1")
         Else
-            rkApp.SetValue("ScreenSaveActive", "0")
+            DesktopKey.SetValue("ScreenSaveActive", "0")
         End If
-        rkApp.Close()
+        DesktopKey.Close()
         Return old
     End Function
 
@@ -424,9 +424,9 @@ Partial Public Class frmWizard
         If OKToWrite Then
             ' Controller indexes are zero-based, so the gains go to CPUSensor - 1. OKToWrite gates
             ' every hardware write, so controls can be filled in without touching the device.
-            Dim x As Boolean = SetTempKp(CPUSensor - 1, PValue.Text)
-            x = SetTempKi(CPUSensor - 1, IValue.Text)
-            x = SetTempKd(CPUSensor - 1, DValue.Text)
+            SetTempKp(CPUSensor - 1, PValue.Text)
+            SetTempKi(CPUSensor - 1, IValue.Text)
+            SetTempKd(CPUSensor - 1, DValue.Text)
         End If
     End Sub
 

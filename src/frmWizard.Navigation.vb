@@ -276,15 +276,15 @@ Partial Public Class frmWizard
 #Region "Navigation Controls"
 
     Private Sub NextButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NextButton.Click
-        Dim Dummy As Boolean, A As Boolean, J As Integer, WeightCount As Integer
+        Dim SettingsLoaded As Boolean, AllZero As Boolean, J As Integer, WeightCount As Integer
 
-        Dummy = True
+        SettingsLoaded = True
         ' Leaving page 2 loads settings. The page number advances only if that succeeds.
         If CurrentPage = 2 Then
-            Dummy = LoadSettings()
+            SettingsLoaded = LoadSettings()
         End If
 
-        If Dummy Then
+        If SettingsLoaded Then
             CurrentPage += 1
             If CurrentPage > 1 Then
                 BackButton.Enabled = True
@@ -298,22 +298,22 @@ Partial Public Class frmWizard
         If CurrentPage = 9 Then
             WeightCount = 0
             Dim WtErr As MsgBoxResult
-            Dim error_ As Boolean = False
+            Dim ZeroRowFound As Boolean = False
             For i As Integer = 1 To SensorCount
-                A = True
+                AllZero = True
                 For J = 1 To FCCount
-                    ' Weightings are compared as exact text: A stays True only if every cell in
-                    ' the row reads "0 %".
-                    If Grid(i, J).Text <> "0 %" Then A = False
+                    ' Weightings are compared as exact text: AllZero stays True only if every
+                    ' cell in the row reads "0 %".
+                    If Grid(i, J).Text <> "0 %" Then AllZero = False
                     ' Stop at the first "100 %" cell so a row is counted at most once.
                     If Grid(i, J).Text = "100 %" Then WeightCount = WeightCount + 1 : Exit For
                 Next
                 ' After a full pass J is FCCount + 1, so this test holds for any all-"0 %" row.
                 ' That row also counts toward WeightCount, so it raises the warning below rather
                 ' than the 100% error.
-                If J >= FCCount And A = True Then error_ = True : WeightCount = WeightCount + 1
+                If J >= FCCount And AllZero = True Then ZeroRowFound = True : WeightCount = WeightCount + 1
             Next
-            If error_ Then
+            If ZeroRowFound Then
                 WtErr = MsgBox("One or more temperatures is not responding to fan speed change and its weightings are thus set to zero. This may be due to a sensor error or the fans truly do not affect temperatures. It is recommended that each sensor have at least one Fan Controller with a weighting of 100%. Do you want to manually adjust the weightings?", 4 + 48 + 4096, "Warning")
                 ' Yes returns to the results page with Back disabled. No lets the wizard continue
                 ' to page 9.
