@@ -56,7 +56,7 @@ Partial Public Class frmWizard
     ''' The top arrow points up with its tip 20 pixels above GrowthMiddle. The other points right
     ''' with its tip 20 pixels right of GrowthLeft.
     ''' </summary>
-    Private Sub VPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pnlGainTune.Paint
+    Private Sub pnlGainTune_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pnlGainTune.Paint
         Dim F As Font = New Font("Microsoft Sans Serif", 12)
         Dim GrowthCenter As Integer = 220
         Dim GrowthMiddle As Integer = 93
@@ -158,65 +158,65 @@ Partial Public Class frmWizard
 
         Index = GetTempUsage(Sensor - 1)
 
-        If Index = 0 Then
+        If Index = TempUsage.QST_OTHER_UNKNOWN Then
             SensorDesc = "Other/Unknown"
         End If
-        If Index = 1 Then
+        If Index = TempUsage.QST_CPU_CORE_TEMP Then
             ' Codes 1 and 2 both mark this as the CPU sensor; if several sensors carry them, the
             ' last one processed wins.
             SensorDesc = "CPU Core"
             CPUSensor = Sensor
         End If
-        If Index = 2 Then
+        If Index = TempUsage.QST_CPU_DIE_TEMP Then
             SensorDesc = "CPU Diode"
             CPUSensor = Sensor
         End If
-        If Index = 9 Then
+        If Index = TempUsage.QST_CPU_INLET_TEMP Then
             SensorDesc = "CPU Inlet"
         End If
-        If Index = 16 Then
+        If Index = TempUsage.QST_GPU_TEMP Then
             SensorDesc = "GPU"
         End If
-        If Index = 15 Then
+        If Index = TempUsage.QST_HARD_DRIVE_TEMP Then
             SensorDesc = "Hard Drive"
         End If
-        If Index = 3 Then
+        If Index = TempUsage.QST_ICH_TEMP Then
             SensorDesc = "ICH"
         End If
-        If Index = 4 Then
+        If Index = TempUsage.QST_MCH_TEMP Then
             SensorDesc = "MCH"
         End If
-        If Index = 6 Then
+        If Index = TempUsage.QST_MEM_TEMP Then
             SensorDesc = "Memory"
         End If
-        If Index = 7 Then
+        If Index = TempUsage.QST_MOBO_AMBIENT_TEMP Then
             SensorDesc = "Motherboard"
         End If
-        If Index = 13 Then
+        If Index = TempUsage.QST_PSU_INLET_TEMP Then
             SensorDesc = "PSU Inlet"
         End If
-        If Index = 14 Then
+        If Index = TempUsage.QST_PSU_OUTLET_TEMP Then
             SensorDesc = "PSU Outlet"
         End If
-        If Index = 12 Then
+        If Index = TempUsage.QST_PSU_TEMP Then
             SensorDesc = "PSU Internal"
         End If
-        If Index = 8 Then
+        If Index = TempUsage.QST_SYS_AMBIENT_TEMP Then
             SensorDesc = "Ambient"
         End If
-        If Index = 10 Then
+        If Index = TempUsage.QST_SYS_INLET_TEMP Then
             SensorDesc = "System Inlet"
         End If
-        If Index = 11 Then
+        If Index = TempUsage.QST_SYS_OUTLET_TEMP Then
             SensorDesc = "System Outlet"
         End If
-        If Index = 5 Then
+        If Index = TempUsage.QST_VR_TEMP Then
             SensorDesc = "VR"
         End If
-        If Index = 17 Then
+        If Index = TempUsage.QST_IOH_TEMP Then
             SensorDesc = "IOH"
         End If
-        If Index = 18 Then
+        If Index = TempUsage.QST_PCH_TEMP Then
             SensorDesc = "PCH"
         End If
 
@@ -386,7 +386,7 @@ Partial Public Class frmWizard
         TemperatureDB(Index).TemperatureSumSq = 0
         TemperatureDB(Index).TemperatureAvg = 0
         TemperatureDB(Index).TemperatureSamples = New Single(STABLE_WINDOW_SIZE - 1) {}
-        For I As Integer = 0 To 119
+        For I As Integer = 0 To STABLE_WINDOW_SIZE - 1
             TemperatureDB(Index).TemperatureSamples(I) = 0
         Next I
     End Sub
@@ -400,7 +400,7 @@ Partial Public Class frmWizard
         PWMDB(Index).PWMSumSq = 0
         PWMDB(Index).PWMAvg = 0
         PWMDB(Index).PWMSamples = New Single(STABLE_WINDOW_SIZE - 1) {}
-        For I As Integer = 0 To 119
+        For I As Integer = 0 To STABLE_WINDOW_SIZE - 1
             PWMDB(Index).PWMSamples(I) = 0
         Next I
     End Sub
@@ -572,7 +572,7 @@ Partial Public Class frmWizard
     ''' slot 0, stay 0.
     ''' </summary>
     Private Function FindTempOvershoot(ByVal StartPoint As Integer) As Array
-        Dim FloatJ As Single
+        Dim DataPoint As Single
         Dim I As Integer
         Dim J As Integer
         Dim Overshoot(SensorCount) As Single
@@ -585,9 +585,9 @@ Partial Public Class frmWizard
             FoundMax = -1000
             If TemperatureDB(J).Response Then
                 For I = StartPoint To PointCounter - 1 - STABLE_WINDOW_SIZE
-                    FloatJ = frmPlot.Temperature.Channel(J - 1).DataY(I)
-                    If FloatJ > FoundMax Then
-                        FoundMax = FloatJ
+                    DataPoint = frmPlot.Temperature.Channel(J - 1).DataY(I)
+                    If DataPoint > FoundMax Then
+                        FoundMax = DataPoint
                     End If
                 Next I
                 ' A peak of 52.5 with an average of 48.0 gives 4.5; a peak below the average gives
@@ -609,7 +609,7 @@ Partial Public Class frmWizard
         Dim I As Integer
         Dim J As Integer
         Dim Overshoot(FCCount) As Single
-        Dim FloatJ As Single
+        Dim DataPoint As Single
         Dim FoundMax As Single
         Dim TotalValue As Single
         Dim AverageValue As Single
@@ -618,9 +618,9 @@ Partial Public Class frmWizard
             FoundMax = -1000
             TotalValue = 0
             For I = StartPoint To PointCounter - 1 - STABLE_WINDOW_SIZE
-                FloatJ = frmPlot.FanPWM.Channel(J - 1).DataY(I)
-                If FloatJ > FoundMax Then
-                    FoundMax = FloatJ
+                DataPoint = frmPlot.FanPWM.Channel(J - 1).DataY(I)
+                If DataPoint > FoundMax Then
+                    FoundMax = DataPoint
                 End If
             Next I
 
@@ -765,35 +765,35 @@ Partial Public Class frmWizard
     Private Function FindCorrectTempIndex(ByVal Description As String) As Integer
 
         If Description = "Other/Unknown" Then
-            Return 0
+            Return TempUsage.QST_OTHER_UNKNOWN
         ElseIf Description = "VR" Then
-            Return 5
+            Return TempUsage.QST_VR_TEMP
         ElseIf Description = "Memory" Then
-            Return 6
+            Return TempUsage.QST_MEM_TEMP
         ElseIf Description = "Motherboard" Then
-            Return 7
+            Return TempUsage.QST_MOBO_AMBIENT_TEMP
         ElseIf Description = "Ambient" Then
-            Return 8
+            Return TempUsage.QST_SYS_AMBIENT_TEMP
         ElseIf Description = "CPU Inlet" Then
-            Return 9
+            Return TempUsage.QST_CPU_INLET_TEMP
         ElseIf Description = "System Inlet" Then
-            Return 10
+            Return TempUsage.QST_SYS_INLET_TEMP
         ElseIf Description = "System Outlet" Then
-            Return 11
+            Return TempUsage.QST_SYS_OUTLET_TEMP
         ElseIf Description = "PSU Internal" Then
-            Return 12
+            Return TempUsage.QST_PSU_TEMP
         ElseIf Description = "PSU Inlet" Then
-            Return 13
+            Return TempUsage.QST_PSU_INLET_TEMP
         ElseIf Description = "PSU Outlet" Then
-            Return 14
+            Return TempUsage.QST_PSU_OUTLET_TEMP
         ElseIf Description = "Hard Drive" Then
-            Return 15
+            Return TempUsage.QST_HARD_DRIVE_TEMP
         ElseIf Description = "GPU" Then
-            Return 16
+            Return TempUsage.QST_GPU_TEMP
         ElseIf Description = "IOH" Then
-            Return 17
+            Return TempUsage.QST_IOH_TEMP
         ElseIf Description = "PCH" Then
-            Return 18
+            Return TempUsage.QST_PCH_TEMP
         End If
 
     End Function

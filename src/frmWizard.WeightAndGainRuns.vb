@@ -25,8 +25,7 @@ Partial Public Class frmWizard
 
         ' TempArray has eight slots and the fan loop writes TempArray(k) for k = 1 to FCCount, so
         ' FCCount must stay at 7 or below. Slot 0 keeps the zeros it was allocated with.
-        Weights = New Single(FCCount, SensorCount) _
-            {}
+        Weights = New Single(FCCount, SensorCount) {}
         ' Array to put our lincoln log results into
         TempArray = New Single(0 To 7)() {Temperature1, Temperature2, Temperature3, Temperature4, _
             Temperature5, Temperature6, Temperature7, Temperature8}
@@ -240,7 +239,7 @@ Partial Public Class frmWizard
             For j As Integer = 1 To SensorCount
                 ' Convert the value to a percentage in 1% increments so the user does
                 ' not try and refine our testing process.
-                Weight = CSng(CInt(100 * Weights(k, j) * 1.0) / 1.0)
+                Weight = CInt(100 * Weights(k, j))
                 ' Display value in the plot window
                 If CalculateFlag = True Then
                     ' Both sides are built the same way as the grid text set below, so an
@@ -377,7 +376,7 @@ Partial Public Class frmWizard
         frmPlot.BringToFront()
 
         ' Find safe levels
-        UpperPower = CInt(OptimalPower + 25)
+        UpperPower = OptimalPower + 25
         ' UpperPower is OptimalPower + 25, capped at 100, and 95 is raised to 100. For the steps
         ' FindOptimalPower can set, 75 and above give 100 (70 gives 95, which is raised), 60 gives
         ' 85 and 50 gives 75.
@@ -390,7 +389,7 @@ Partial Public Class frmWizard
         ' LowerPower is OptimalPower + 5, with 95, 65 and 55 moved to 90, 70 and 60. For steps 90,
         ' 85, 80, 75, 70, 60 and 50 this gives 90, 90, 85, 80, 75, 70 and 60, so LowerPower never
         ' exceeds UpperPower.
-        LowerPower = CInt(OptimalPower + 5)
+        LowerPower = OptimalPower + 5
         If LowerPower = 95 Then LowerPower = 90
         If LowerPower = 65 Then LowerPower = 70
         If LowerPower = 55 Then LowerPower = 60
@@ -657,8 +656,7 @@ Partial Public Class frmWizard
         Dim PWMValues() As Integer = {90, 85, 80, 75, 70, 60, 50}
         Dim Answer As Integer
 
-        ' The bound 6 is the last index of PWMValues and must change with the list.
-        For i = 0 To 6
+        For i = 0 To UBound(PWMValues)
 
             If StartMaxPower(PWMValues(i)) Then
 
