@@ -201,7 +201,7 @@ Partial Public Class frmWizard
 		Fired = False
 		' Enter moves focus to NextButton. That raises LostFocus on this box and so runs the same
 		' validation as tabbing away.
-		If eventArgs.KeyChar = Chr(13) Then
+		If eventArgs.KeyChar = ControlChars.Cr Then
 			NextButton.Focus()
 		End If
 	End Sub
@@ -210,7 +210,7 @@ Partial Public Class frmWizard
 		' Same as the grid boxes: typing re-arms validation, and Enter moves focus to NextButton,
 		' which validates this box through its LostFocus.
 		Fired = False
-		If eventArgs.KeyChar = Chr(13) Then
+		If eventArgs.KeyChar = ControlChars.Cr Then
 			NextButton.Focus()
 		End If
 	End Sub
@@ -590,7 +590,7 @@ Partial Public Class frmWizard
 		' Typing re-arms validation, and Enter moves focus to NextButton, which validates the
 		' limit through TempLimit_LostFocus.
 		Fired = False
-		If eventArgs.KeyChar = Chr(13) Then
+		If eventArgs.KeyChar = ControlChars.Cr Then
 			NextButton.Focus()
 		End If
 	End Sub

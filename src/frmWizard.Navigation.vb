@@ -245,7 +245,7 @@ Partial Public Class frmWizard
             ' On failure the path is cleared and False is returned, so NextButton_Click leaves the
             ' wizard on page 2 and no hardware counts are read.
             If ReadConfig(INIFile.Text) = False Then
-                MsgBox("Unable to load .ini file.", 48 + 4096)
+                MsgBox("Unable to load .ini file.", MsgBoxStyle.Exclamation Or MsgBoxStyle.SystemModal)
                 INIFile.Text = ""
                 LoadSettings = False
                 Exit Function
@@ -314,7 +314,7 @@ Partial Public Class frmWizard
                 If J >= FCCount And AllZero = True Then ZeroRowFound = True : WeightCount = WeightCount + 1
             Next
             If ZeroRowFound Then
-                WtErr = MsgBox("One or more temperatures is not responding to fan speed change and its weightings are thus set to zero. This may be due to a sensor error or the fans truly do not affect temperatures. It is recommended that each sensor have at least one Fan Controller with a weighting of 100%. Do you want to manually adjust the weightings?", 4 + 48 + 4096, "Warning")
+                WtErr = MsgBox("One or more temperatures is not responding to fan speed change and its weightings are thus set to zero. This may be due to a sensor error or the fans truly do not affect temperatures. It is recommended that each sensor have at least one Fan Controller with a weighting of 100%. Do you want to manually adjust the weightings?", MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation Or MsgBoxStyle.SystemModal, "Warning")
                 ' Yes returns to the results page with Back disabled. No lets the wizard continue
                 ' to page 9.
                 If WtErr = MsgBoxResult.Yes Then
@@ -334,7 +334,7 @@ Partial Public Class frmWizard
     Private Sub BackButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackButton.Click
         Dim WindowStatus As MsgBoxResult
 
-        If CurrentPage = 3 Then WindowStatus = MsgBox("Returning to the Tool Options screen will clear any changes that have been made.  Do you want to continue?", 4 + 48 + 4096, "Warning")
+        If CurrentPage = 3 Then WindowStatus = MsgBox("Returning to the Tool Options screen will clear any changes that have been made.  Do you want to continue?", MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation Or MsgBoxStyle.SystemModal, "Warning")
 
         ' WindowStatus stays at its default unless the page 3 prompt was shown, so only an answer
         ' of No cancels.
@@ -357,7 +357,7 @@ Partial Public Class frmWizard
     ''' </summary>
     Private Sub DisplayNextScene(ByVal DisplayPage As Short)
 
-        Dim tmpform As Object = New Form
+        Dim tmpform As New Form
         With tmpform
             ' The +1 offset matches the (1, 1) location given to every panel.
             .Location = New Drawing.Point(PointToScreen(New Drawing.Point(0, 0)).X + 1, PointToScreen(New Drawing.Point(0, 0)).Y + 1)
