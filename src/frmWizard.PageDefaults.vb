@@ -31,8 +31,8 @@ Partial Public Class frmWizard
         Fan7Enable.Enabled = False
         Fan8Enable.Enabled = False
 
-        ' Each later block tests FanCount against its own position, so fan n loads only when
-        ' FanCount is n or more. "Not (FanCount < n)" means the same as ">= n".
+        ' Each block tests FanCount against its own position, so fan n loads only when FanCount
+        ' is n or more.
         If FanCount >= 1 Then
             Fan1Enable.Checked = True
             ' The usage index must be set before the title is read on the next line, because the
@@ -46,7 +46,7 @@ Partial Public Class frmWizard
                 frmPlot.FanRPM.Channel(0).VisibleInLegend = False
             End If
         End If
-        If Not (FanCount < 2) Then
+        If FanCount >= 2 Then
             Fan2Enable.Checked = True
             Fan2Use.SelectedIndex = GetFanUsage(1)
             frmPlot.FanRPM.Channel(1).TitleText = CType(Fan2Use.SelectedItem, String)
@@ -59,7 +59,7 @@ Partial Public Class frmWizard
             End If
         End If
 
-        If Not (FanCount < 3) Then
+        If FanCount >= 3 Then
             Fan3Enable.Checked = True
             Fan3Use.SelectedIndex = GetFanUsage(2)
             frmPlot.FanRPM.Channel(2).TitleText = CType(Fan3Use.SelectedItem, String)
@@ -72,7 +72,7 @@ Partial Public Class frmWizard
             End If
         End If
 
-        If Not (FanCount < 4) Then
+        If FanCount >= 4 Then
             Fan4Enable.Checked = True
             Fan4Use.SelectedIndex = GetFanUsage(3)
             frmPlot.FanRPM.Channel(3).TitleText = CType(Fan4Use.SelectedItem, String)
@@ -84,7 +84,7 @@ Partial Public Class frmWizard
 
             End If
         End If
-        If Not (FanCount < 5) Then
+        If FanCount >= 5 Then
             Fan5Enable.Checked = True
             Fan5Use.SelectedIndex = GetFanUsage(4)
             frmPlot.FanRPM.Channel(4).TitleText = CType(Fan5Use.SelectedItem, String)
@@ -96,7 +96,7 @@ Partial Public Class frmWizard
 
             End If
         End If
-        If Not (FanCount < 6) Then
+        If FanCount >= 6 Then
             Fan6Enable.Checked = True
             Fan6Use.SelectedIndex = GetFanUsage(5)
             frmPlot.FanRPM.Channel(5).TitleText = CType(Fan6Use.SelectedItem, String)
@@ -109,7 +109,7 @@ Partial Public Class frmWizard
             End If
         End If
 
-        If Not (FanCount < 7) Then
+        If FanCount >= 7 Then
             Fan7Enable.Checked = True
             Fan7Use.SelectedIndex = GetFanUsage(6)
             frmPlot.FanRPM.Channel(6).TitleText = CType(Fan7Use.SelectedItem, String)
@@ -121,7 +121,7 @@ Partial Public Class frmWizard
 
             End If
         End If
-        If Not (FanCount < 8) Then
+        If FanCount >= 8 Then
             Fan8Enable.Checked = True
             Fan8Use.SelectedIndex = GetFanUsage(7)
             frmPlot.FanRPM.Channel(7).TitleText = CType(Fan8Use.SelectedItem, String)
@@ -208,7 +208,7 @@ Partial Public Class frmWizard
                 Fan1SigFreq.Enabled = False
             End If
         End If
-        If Not (FCCount < 2) Then
+        If FCCount >= 2 Then
             FC2Enable.Checked = True
             FC2Use.SelectedIndex = GetPWMUsage(1)
             frmPlot.FanPWM.Channel(1).TitleText = CType(FC2Use.SelectedItem, String)
@@ -244,7 +244,7 @@ Partial Public Class frmWizard
             End If
         End If
 
-        If Not (FCCount < 3) Then
+        If FCCount >= 3 Then
             FC3Enable.Checked = True
             FC3Use.SelectedIndex = GetPWMUsage(2)
             frmPlot.FanPWM.Channel(2).TitleText = CType(FC3Use.SelectedItem, String)
@@ -279,7 +279,7 @@ Partial Public Class frmWizard
             End If
         End If
 
-        If Not (FCCount < 4) Then
+        If FCCount >= 4 Then
             FC4Enable.Checked = True
             FC4Use.SelectedIndex = GetPWMUsage(3)
             frmPlot.FanPWM.Channel(3).TitleText = CType(FC4Use.SelectedItem, String)
@@ -313,7 +313,7 @@ Partial Public Class frmWizard
                 Fan4SigFreq.Enabled = False
             End If
         End If
-        If Not (FCCount < 5) Then
+        If FCCount >= 5 Then
             FC5Enable.Checked = True
             FC5Use.SelectedIndex = GetPWMUsage(4)
             frmPlot.FanPWM.Channel(4).TitleText = CType(FC5Use.SelectedItem, String)
@@ -347,7 +347,7 @@ Partial Public Class frmWizard
                 Fan5SigFreq.Enabled = False
             End If
         End If
-        If Not (FCCount < 6) Then
+        If FCCount >= 6 Then
             FC6Enable.Checked = True
             FC6Use.SelectedIndex = GetPWMUsage(5)
             frmPlot.FanPWM.Channel(5).TitleText = CType(FC6Use.SelectedItem, String)
@@ -381,7 +381,7 @@ Partial Public Class frmWizard
                 Fan6SigFreq.Enabled = False
             End If
         End If
-        If Not (FCCount < 7) Then
+        If FCCount >= 7 Then
             FC7Enable.Checked = True
             FC7Use.SelectedIndex = GetPWMUsage(6)
             frmPlot.FanPWM.Channel(6).TitleText = CType(FC7Use.SelectedItem, String)
@@ -415,7 +415,7 @@ Partial Public Class frmWizard
                 Fan7SigFreq.Enabled = False
             End If
         End If
-        If Not (FCCount < 8) Then
+        If FCCount >= 8 Then
             FC8Enable.Checked = True
             FC8Use.SelectedIndex = GetPWMUsage(7)
             frmPlot.FanPWM.Channel(7).TitleText = CType(FC8Use.SelectedItem, String)

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The wizard run in a process of its own, for the jobs that end the program with End and for
+''' The wizard run in a process of its own, for the steps that end the program with End and for
 ''' boards other than the shipped one. The tests start it as "Tests.exe finish BOARD INI LOG"
 ''' (every page to Finish), "Tests.exe close BOARD" (a limit edited, then the window closed) or
 ''' "Tests.exe weights BOARD" (Calculate Weights) and read what it prints: one "name: value"

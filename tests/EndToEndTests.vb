@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' The long runs and the jobs that end the program with End (Finish, closing the window),
+''' The long runs and the steps that end the program with End (Finish, closing the window),
 ''' through the wizard in a process of its own (Driver), on a board of its own.
 ''' </summary>
 Public Class EndToEndTests
